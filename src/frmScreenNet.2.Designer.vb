@@ -1,0 +1,54 @@
+Partial Class frmScreenNet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnEsci As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnStrip As MenuStrip
+    Friend WithEvents mnFile As ToolStripMenuItem
+    Friend WithEvents mnApri As ToolStripMenuItem
+    Friend WithEvents mnLast1 As ToolStripMenuItem
+    Friend WithEvents mnLast2 As ToolStripMenuItem
+    Friend WithEvents mnLast3 As ToolStripMenuItem
+    Friend WithEvents mnLast4 As ToolStripMenuItem
+    Friend WithEvents mnSeparaEsci As ToolStripSeparator
+    Friend WithEvents mnEsci As ToolStripMenuItem
+    Friend WithEvents mnOption As ToolStripMenuItem
+    Friend WithEvents mnAbilitaHotKeys As ToolStripMenuItem
+    Friend WithEvents mnOnTop As ToolStripMenuItem
+    Friend WithEvents ctmNotify As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnVisualizzaNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnEsciNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnSeparaImmagini As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents btnSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnCattura As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnArea As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnActive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnLastRegion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnConfig As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnMultiCapture As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnHomePage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnDona As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnFeedBack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents mnWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnWindowRiduciTutte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsImageSize As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnLng As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnLngItaliano As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnAboutNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ntfIcon As System.Windows.Forms.NotifyIcon
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmScreenNet
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnExplorer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnAutosave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsImageColor As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsImageRes As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents btnCattura As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents btnScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnActive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnArea As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnWallpaper As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnLastRegion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnLngEnglish As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsInfo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mnCheckForUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnZoomIn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnZoomOut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnModifica As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnCaptureProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsImageZoom As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsZoom50 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsZoom100 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsFitToScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsZ25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsZ10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsZ150 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsZ200 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsZ300 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnUndo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnSeparaBtnImmagine As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnConfigNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnWallpaper As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnEdit As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents btnEditColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnOptionNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnScreenNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnMultiCaptureNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnAutoSaveNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnAutosavePromptNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnCaptureWindowNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnAreaNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnLastRegionNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnActiveNofify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnCaptureDeskTopNotify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+End Class
