@@ -3,7 +3,7 @@ Public Class frmResize
     Dim lSize As Size
 
 
-    Friend ReadOnly Property ImageSize() As Size
+    Friend Property ImageSize() As Size
         Get
             Dim res As New Size
             If optPixel.Checked Then
@@ -15,6 +15,16 @@ Public Class frmResize
             If res.Width = 0 OrElse res.Height = 0 Then Return lSize
             Return res
         End Get
+        Set(ByVal value As Size)
+            ' Dimensioni dell'immagine da ridimensionare: base per proporzioni e percentuali.
+            lSize = value
+            NumericUpDown1.Maximum = Math.Max(NumericUpDown1.Maximum, value.Width)
+            NumericUpDown2.Maximum = Math.Max(NumericUpDown2.Maximum, value.Height)
+            NumericUpDown1.Value = value.Width
+            NumericUpDown2.Value = value.Height
+            lblW.Text = value.Width : lblWNew.Text = value.Width
+            lblH.Text = value.Height : lblHNew.Text = value.Height
+        End Set
     End Property
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click

@@ -1004,7 +1004,6 @@ Partial Class frmScreenNet
         Me.IsMdiContainer = True
         Me.MainMenuStrip = Me.mnStrip
         Me.Name = "frmScreenNet"
-        Me.ShowInTaskbar = False
         Me.Text = "ScreenNet"
         Me.ToolStrip2.ResumeLayout(False)
         Me.ToolStrip2.PerformLayout()

@@ -128,6 +128,10 @@ Partial Public Class frmScreenNet
     ''' This is the handle of the desktop window, which spans the whole screen.
     ''' </summary>
     Private Declare Function GetDesktopWindow Lib "user32" () As Integer
+    ''' <summary>
+    ''' The handle of the window that holds the screen point, or 0 where there is none.
+    ''' </summary>
+    Private Declare Function WindowFromPoint Lib "user32" (ByVal xPoint As Integer, ByVal yPoint As Integer) As Integer
 
     'x il background
     Private oBackground As Bitmap

@@ -9,6 +9,34 @@ Public Class frmUpdate
 
     Private WithEvents TCP As New System.Net.WebClient
 
+    ''' <summary>
+    ''' Version and file name of the newest release; Version stays "" until a page gives them.
+    ''' </summary>
+    Private Structure stVersion
+        Dim Version As String
+        Dim FileName As String
+    End Structure
+    Private NewVersion As stVersion
+
+    ''' <summary>
+    ''' Reads the update page at ScreenNetUri and takes "version|file name" from between myTag and
+    ''' its closing tag. A page that can't be read or holds no tag leaves Version "".
+    ''' </summary>
+    Private Sub CheckUpdate()
+        NewVersion.Version = ""
+        NewVersion.FileName = ""
+        Try
+            Dim pagina As String = New System.Net.WebClient().DownloadString(mySession.ScreenNetUri)
+            Dim inizio As Integer = pagina.IndexOf(myTag)
+            Dim fine As Integer = pagina.IndexOf(myTag.Insert(1, "/"))
+            If inizio < 0 OrElse fine < inizio Then Exit Sub
+            Dim parti() As String = pagina.Substring(inizio + myTag.Length, fine - inizio - myTag.Length).Split("|"c)
+            NewVersion.FileName = parti(UBound(parti)).Trim
+            NewVersion.Version = parti(0).Trim
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Private Sub frmUpdate_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         PictureBox1.Image = My.Resources.Go.ToBitmap
         lblVersionCurrentText.Text = Lingua.LS2(lblVersionCurrentText) & " " & VersionCurrent
