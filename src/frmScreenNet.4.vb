@@ -573,7 +573,7 @@ mnLast2.Click, mnLast3.Click, mnLast4.Click
         mnCaptureProgram.Checked = My.Settings.IncludeProgram
     End Sub
 
-    Private Sub tsZoom100_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsZoom100.Click, tsZ10.Click, tsZ25.Click, tsZoom50.Click, tsZ150.Click, tsZ200.Click, tsZ300.Click, tsFitToScreen.Click
+    Private Sub tsZoom100_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsZoom100.Click, tsZ10.Click, tsZ25.Click, tsZoom50.Click, ToolStripMenuItem7.Click, tsZ150.Click, tsZ200.Click, tsZ300.Click, tsFitToScreen.Click
         Dim frm As frmImage = activeFrm
         If frm Is Nothing Then Exit Sub
         ' Each zoom item keeps its level in Tag; Val gives 0 for a tag that is not numeric.

@@ -119,7 +119,7 @@ Partial Public Class frmScreenNet
         Printer = 3
     End Enum
 
-    Private Sub btnRegionSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegionSetup.Click
+    Private Sub btnRegionSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegionSetup.Click, mnRegionSetup.Click, ToolStripMenuItem4.Click
         Dim frm As frmRegion = New frmRegion()
 
         frm.Show()

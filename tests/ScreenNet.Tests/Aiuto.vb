@@ -1,0 +1,117 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Acts on the dialogs that a job opens while it runs: each step waits for the next new form that
+''' fits it (a modal form, a message box, a file dialog), then acts on it.
+''' </summary>
+Friend Class Dialoghi
+    Implements IDisposable
+
+    Private ReadOnly passi As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private ReadOnly visti As New HashSet(Of Form)
+    Private WithEvents orologio As New Timer With {.Interval = 50}
+    Public ReadOnly Messaggi As New List(Of String)
+
+    Sub New()
+        For Each f As Form In Application.OpenForms : visti.Add(f) : Next
+        orologio.Start()
+    End Sub
+
+    Function Quando(Of T As Form)(ByVal azione As Action(Of T)) As Dialoghi
+        passi.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) azione(CType(f, T))))
+        Return Me
+    End Function
+
+    ''' <summary>A message box: its text is kept in Messaggi and it closes with the answer.</summary>
+    Function Messaggio(Optional ByVal risposta As DialogResult = DialogResult.OK) As Dialoghi
+        passi.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+            Function(f) f.GetType.Name = "MessageBoxForm",
+            Sub(f)
+                Messaggi.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                f.DialogResult = risposta
+            End Sub))
+        Return Me
+    End Function
+
+    ''' <summary>A file dialog of Mono: the file name is typed in and the dialog confirmed.</summary>
+    Function File(ByVal dialogo As FileDialog, ByVal nome As String) As Dialoghi
+        passi.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+            Function(f) f.GetType.Name = "DialogForm",
+            Sub(f)
+                dialogo.FileName = nome
+                f.DialogResult = DialogResult.OK
+            End Sub))
+        Return Me
+    End Function
+
+    ReadOnly Property Finiti As Boolean
+        Get
+            Return passi.Count = 0
+        End Get
+    End Property
+
+    Private Sub orologio_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles orologio.Tick
+        If passi.Count = 0 Then Exit Sub
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If visti.Contains(f) OrElse Not f.Visible Then Continue For
+            If Not passi.Peek.Key(f) Then Continue For
+            visti.Add(f)
+            Dim azione As Action(Of Form) = passi.Dequeue().Value
+            azione(f)
+            Exit For
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        orologio.Dispose()
+    End Sub
+End Class
+
+Friend Module Aiuto
+
+    ''' <summary>The program's folder as the program sees it (the runner's folder).</summary>
+    Function Cartella() As String
+        Return Path.GetDirectoryName(Assembly.GetEntryAssembly().Location)
+    End Function
+
+    ''' <summary>Pumps messages for a while, so that shown forms paint and timers run.</summary>
+    Sub Attendi(Optional ByVal ms As Integer = 300)
+        Dim fine = Now.AddMilliseconds(ms)
+        While Now < fine
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    ''' <summary>Calls a private handler of a form, as its Handles clause would.</summary>
+    Sub Chiama(ByVal oggetto As Object, ByVal nome As String, ParamArray argomenti() As Object)
+        oggetto.GetType.GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(oggetto, argomenti)
+    End Sub
+
+    ''' <summary>An image of its own: four coloured quarters, w by h.</summary>
+    Function Immagine(ByVal w As Integer, ByVal h As Integer) As Bitmap
+        Dim bmp As New Bitmap(w, h)
+        Using g = Graphics.FromImage(bmp)
+            g.FillRectangle(Brushes.Red, 0, 0, w \ 2, h \ 2)
+            g.FillRectangle(Brushes.Lime, w \ 2, 0, w - w \ 2, h \ 2)
+            g.FillRectangle(Brushes.Blue, 0, h \ 2, w \ 2, h - h \ 2)
+            g.FillRectangle(Brushes.White, w \ 2, h \ 2, w - w \ 2, h - h \ 2)
+        End Using
+        Return bmp
+    End Function
+
+    ''' <summary>The main window, shown, with no image window left from another test.</summary>
+    Function Principale() As ScreenNet.frmScreenNet
+        Dim frm = ScreenNet.My.MyProject.Forms.frmScreenNet
+        If Not frm.Visible Then frm.Show()
+        For Each c In frm.MdiChildren
+            c.Tag = "chiusa"
+            c.Dispose()
+        Next
+        Attendi(100)
+        Return frm
+    End Function
+
+End Module
