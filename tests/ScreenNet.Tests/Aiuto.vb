@@ -35,13 +35,15 @@ Friend Class Dialoghi
         Return Me
     End Function
 
-    ''' <summary>A file dialog of Mono: the file name is typed in and the dialog confirmed.</summary>
-    Function File(ByVal dialogo As FileDialog, ByVal nome As String) As Dialoghi
+    ''' <summary>A file dialog of Mono: the file name is typed into its box and Open or Save pressed.</summary>
+    Function File(ByVal nome As String) As Dialoghi
         passi.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
             Function(f) f.GetType.Name = "DialogForm",
             Sub(f)
-                dialogo.FileName = nome
-                f.DialogResult = DialogResult.OK
+                Dim casella = f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                casella.Text = nome
+                Dim conferma = f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save")
+                conferma.PerformClick()
             End Sub))
         Return Me
     End Function
@@ -106,6 +108,7 @@ Friend Module Aiuto
     Function Principale() As ScreenNet.frmScreenNet
         Dim frm = ScreenNet.My.MyProject.Forms.frmScreenNet
         If Not frm.Visible Then frm.Show()
+        ScreenNet.My.MySettings.Default.Language = "Italian"
         For Each c In frm.MdiChildren
             c.Tag = "chiusa"
             c.Dispose()
