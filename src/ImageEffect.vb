@@ -64,7 +64,7 @@ ByVal img As Image, ByVal cm As ColorMatrix) As Boolean
             New Single() {0, -1, 0, 0, 0}, _
             New Single() {0, 0, -1, 0, 0}, _
             New Single() {0, 0, 0, 1, 0}, _
-            New Single() {0, 0, 0, 0, 1}})
+            New Single() {1, 1, 1, 0, 1}})
 
 
         Return draw_adjusted_image(img, cm)

@@ -118,3 +118,28 @@ Friend Module Aiuto
     End Function
 
 End Module
+
+Friend Module AiutoImmagini
+
+    ''' <summary>Raises a control's event through its protected On method, as Windows Forms does.</summary>
+    Sub Evento(ByVal controllo As Control, ByVal metodo As String, ByVal argomenti As EventArgs)
+        GetType(Control).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controllo, New Object() {argomenti})
+    End Sub
+
+    ''' <summary>Opens an image of its own, w by h, as a file dropped on the main window.</summary>
+    Function NuovaImmagine(ByVal frm As ScreenNet.frmScreenNet, ByVal w As Integer, ByVal h As Integer) As ScreenNet.frmImage
+        Dim nome = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & ".png")
+        Immagine(w, h).Save(nome, Imaging.ImageFormat.Png)
+        Dim dati As New DataObject(DataFormats.FileDrop, New String() {nome})
+        Chiama(frm, "frmScreenNet_DragDrop", frm, New DragEventArgs(dati, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Dim img = frm.MdiChildren.Cast(Of ScreenNet.frmImage).Last
+        img.Activate()
+        Attendi(200)
+        Return img
+    End Function
+
+    Function Pixel(ByVal img As ScreenNet.frmImage, ByVal x As Integer, ByVal y As Integer) As Color
+        Return CType(img.PictureBox1.Image, Bitmap).GetPixel(x, y)
+    End Function
+
+End Module

@@ -31,7 +31,8 @@ Public Class AvvioTest
         ScreenNet.My.MySettings.Default.LastSize = New Size(300, 300)
         HotKeys.FullScreen.hotKeyChar = Keys.None
         Try
-            frm = Principale()
+            frm = ScreenNet.My.MyProject.Forms.frmScreenNet
+            frm.Show()
             Assert.Equal("=""Riavvio""###", ScreenNet.My.MySettings.Default.FileNameDefault)
             Assert.Equal("English", ScreenNet.My.MySettings.Default.Language)
             Assert.Equal(New Size(700, 500), frm.Size)
