@@ -7,7 +7,7 @@ dotnet build tests/ScreenNet.Tests/ScreenNet.Tests.vbproj -v q -nologo
 cd tests/ScreenNet.Tests/bin/Debug/net48
 rm -f ScreenNet.ini xunit.console.ini risultati.xml
 set +e
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'openbox & sleep 1; mono xunit.console.exe ScreenNet.Tests.dll -noappdomain -xml risultati.xml "$@"' run "$@"
+MONO_IOMAP=all timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" bash -c 'openbox & sleep 1; mono xunit.console.exe ScreenNet.Tests.dll -noappdomain -xml risultati.xml "$@"' run "$@"
 rc=$?
 set -e
 [ -f risultati.xml ] && python3 - <<'PY'

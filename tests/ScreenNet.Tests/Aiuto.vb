@@ -61,7 +61,9 @@ Friend Class Dialoghi
             If Not passi.Peek.Key(f) Then Continue For
             visti.Add(f)
             Dim azione As Action(Of Form) = passi.Dequeue().Value
-            azione(f)
+            ' Mono does not tick a timer again while its Tick runs, so the step runs after this
+            ' Tick returns; a dialog it opens is then handled by the next ticks.
+            f.BeginInvoke(New MethodInvoker(Sub() azione(f)))
             Exit For
         Next
     End Sub
