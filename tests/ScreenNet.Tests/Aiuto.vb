@@ -11,6 +11,7 @@ Friend Class Dialoghi
 
     Private ReadOnly passi As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly visti As New HashSet(Of Form)
+    Private ReadOnly orfani As New Dictionary(Of Form, DateTime)
     Private WithEvents orologio As New Timer With {.Interval = 50}
     Public ReadOnly Messaggi As New List(Of String)
 
@@ -55,16 +56,24 @@ Friend Class Dialoghi
     End Property
 
     Private Sub orologio_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles orologio.Tick
-        If passi.Count = 0 Then Exit Sub
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             If visti.Contains(f) OrElse Not f.Visible Then Continue For
-            If Not passi.Peek.Key(f) Then Continue For
-            visti.Add(f)
-            Dim azione As Action(Of Form) = passi.Dequeue().Value
-            ' Mono does not tick a timer again while its Tick runs, so the step runs after this
-            ' Tick returns; a dialog it opens is then handled by the next ticks.
-            f.BeginInvoke(New MethodInvoker(Sub() azione(f)))
-            Exit For
+            If passi.Count > 0 AndAlso passi.Peek.Key(f) Then
+                visti.Add(f)
+                Dim azione As Action(Of Form) = passi.Dequeue().Value
+                ' Mono does not tick a timer again while its Tick runs, so the step runs after this
+                ' Tick returns; a dialog it opens is then handled by the next ticks.
+                f.BeginInvoke(New MethodInvoker(Sub() azione(f)))
+                Exit For
+            End If
+            ' A form that no step expects is closed after a while, so the test fails instead of
+            ' waiting for ever.
+            If Not orfani.ContainsKey(f) Then orfani(f) = Now
+            If (Now - orfani(f)).TotalSeconds > 10 Then
+                visti.Add(f)
+                Messaggi.Add("non atteso: " & f.GetType.Name)
+                f.BeginInvoke(New MethodInvoker(Sub() f.Close()))
+            End If
         Next
     End Sub
 
