@@ -12,6 +12,7 @@ Friend Class Dialoghi
     Private ReadOnly passi As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly visti As New HashSet(Of Form)
     Private ReadOnly orfani As New Dictionary(Of Form, DateTime)
+    Private errore As Exception
     Private WithEvents orologio As New Timer With {.Interval = 50}
     Public ReadOnly Messaggi As New List(Of String)
 
@@ -63,7 +64,15 @@ Friend Class Dialoghi
                 Dim azione As Action(Of Form) = passi.Dequeue().Value
                 ' Mono does not tick a timer again while its Tick runs, so the step runs after this
                 ' Tick returns; a dialog it opens is then handled by the next ticks.
-                f.BeginInvoke(New MethodInvoker(Sub() azione(f)))
+                f.BeginInvoke(New MethodInvoker(Sub()
+                                                    Try
+                                                        azione(f)
+                                                    Catch ex As Exception
+                                                        ' The form closes and Dispose throws, so the test fails.
+                                                        If errore Is Nothing Then errore = ex
+                                                        f.Close()
+                                                    End Try
+                                                End Sub))
                 Exit For
             End If
             ' A form that no step expects is closed after a while, so the test fails instead of
@@ -79,6 +88,7 @@ Friend Class Dialoghi
 
     Public Sub Dispose() Implements IDisposable.Dispose
         orologio.Dispose()
+        If errore IsNot Nothing Then Throw New Exception("A dialog step failed", errore)
     End Sub
 End Class
 
