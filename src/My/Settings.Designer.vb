@@ -18,6 +18,31 @@ Namespace My
             End Get
         End Property
 
+        ''' <summary>
+        ''' Takes the settings of the earlier version. Mono reads no earlier version
+        ''' (GetPreviousVersion is not implemented there) and its Upgrade empties the string
+        ''' settings already loaded, so there the current settings stay as they are.
+        ''' </summary>
+        Public Shadows Sub Upgrade()
+            Try
+                GetPreviousVersion("Updated")
+            Catch ex As Global.System.NotImplementedException
+                Exit Sub
+            End Try
+            MyBase.Upgrade()
+        End Sub
+
+        ''' <summary>
+        ''' Mono's settings provider writes an empty value for each setting not changed since it
+        ''' was read, and reads it back as "". Giving each loaded value again saves them all.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each valore As Global.System.Configuration.SettingsPropertyValue In PropertyValues
+                Me(valore.Name) = valore.PropertyValue
+            Next
+            MyBase.Save()
+        End Sub
+
 
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _

@@ -46,6 +46,20 @@ Public Class AvvioTest
     End Sub
 
     <Fact>
+    Sub LeImpostazioniNonCambiateSopravvivonoAlSalvataggio()
+        Dim s = ScreenNet.My.MySettings.Default
+        s.LastText = "Prova"
+        s.Save()
+        s.Reload()
+        s.PenSize = 7
+        s.Upgrade()
+        s.Save()
+        s.Reload()
+        Assert.Equal("Prova", s.LastText)
+        Assert.Equal(7, s.PenSize)
+    End Sub
+
+    <Fact>
     Sub IniReadDaIlPredefinitoDoveFileSezioneOChiaveMancano()
         Dim ini = Path.GetTempFileName()
         clsIni.Write(ini, "Uno", "A", "1")
