@@ -159,6 +159,12 @@ Friend Module AiutoImmagini
         Return img
     End Function
 
+    ''' <summary>Opens and closes a menu, as the user does before clicking one of its items.</summary>
+    Sub ApriMenu(ByVal menu As ToolStripDropDownItem)
+        menu.ShowDropDown()
+        menu.HideDropDown()
+    End Sub
+
     Function Pixel(ByVal img As ScreenNet.frmImage, ByVal x As Integer, ByVal y As Integer) As Color
         Return CType(img.PictureBox1.Image, Bitmap).GetPixel(x, y)
     End Function

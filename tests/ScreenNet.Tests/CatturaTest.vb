@@ -46,16 +46,14 @@ Public Class CatturaTest
         Try
             Using d As New Dialoghi
                 d.Quando(Of frmRegion)(AddressOf Conferma)
-                frm.mnCattura.ShowDropDown()
-                frm.mnCattura.HideDropDown()
+                ApriMenu(frm.mnCattura)
                 frm.mnRegion.PerformClick()
                 Assert.True(d.Finiti)
             End Using
             Dim rec = ScreenNet.My.MySettings.Default.CapturedRec
             Assert.True(rec.Width > 100 AndAlso rec.Height > 50)
             UgualeAlBersaglio(b, frm.MdiChildren.Cast(Of frmImage).Single.PictureBox1.Image)
-            frm.mnCattura.ShowDropDown()
-            frm.mnCattura.HideDropDown()
+            ApriMenu(frm.mnCattura)
             Assert.True(frm.mnLastRegion.Enabled)
             frm.mnLastRegion.PerformClick()
             UgualeAlBersaglio(b, frm.MdiChildren.Cast(Of frmImage).Last.PictureBox1.Image)
@@ -69,11 +67,9 @@ Public Class CatturaTest
     Sub SenzaRegioneUltimaRegioneEDisabilitata()
         Dim frm = Principale()
         ScreenNet.My.MySettings.Default.CapturedRec = Rectangle.Empty
-        frm.mnCattura.ShowDropDown()
-        frm.mnCattura.HideDropDown()
+        ApriMenu(frm.mnCattura)
         Assert.False(frm.mnLastRegion.Enabled)
-        frm.btnCattura.ShowDropDown()
-        frm.btnCattura.HideDropDown()
+        ApriMenu(frm.btnCattura)
         Assert.False(frm.btnLastRegion.Enabled)
     End Sub
 
@@ -92,8 +88,7 @@ Public Class CatturaTest
         Dim impostata = ScreenNet.My.MySettings.Default.CapturedRec
         Using d As New Dialoghi
             d.Quando(Of frmRegion)(Sub(f) Evento(f, "OnKeyDown", New KeyEventArgs(Keys.Escape)))
-            frm.mnCattura.ShowDropDown()
-            frm.mnCattura.HideDropDown()
+            ApriMenu(frm.mnCattura)
             frm.mnRegion.PerformClick()
             Assert.True(d.Finiti)
         End Using
@@ -106,24 +101,20 @@ Public Class CatturaTest
         Dim frm = Principale()
         Prepara()
         Dim b = Bersaglio()
-        frm.mnCattura.ShowDropDown()
-        frm.mnCattura.HideDropDown()
+        ApriMenu(frm.mnCattura)
         frm.mnMultiCapture.PerformClick()
         Try
             Using d As New Dialoghi
                 d.Quando(Of frmRegion)(AddressOf Conferma).Quando(Of frmRegion)(Sub(f) f.Close())
-                frm.mnCattura.ShowDropDown()
-                frm.mnCattura.HideDropDown()
+                ApriMenu(frm.mnCattura)
                 frm.mnRegion.PerformClick()
                 Assert.True(d.Finiti)
             End Using
             Assert.Single(frm.MdiChildren)
         Finally
-            frm.mnCattura.ShowDropDown()
-            frm.mnCattura.HideDropDown()
+            ApriMenu(frm.mnCattura)
             frm.mnMultiCapture.PerformClick()
-            frm.mnCattura.ShowDropDown()
-            frm.mnCattura.HideDropDown()
+            ApriMenu(frm.mnCattura)
             b.Dispose()
         End Try
     End Sub

@@ -29,8 +29,7 @@ Public Class ConfigTest
         End Using
         Assert.Equal(400, ScreenNet.My.MySettings.Default.WaitTime)
         ScreenNet.My.MySettings.Default.CapturedRec = New Rectangle(0, 0, 12, 8)
-        frm.mnCattura.ShowDropDown()
-        frm.mnCattura.HideDropDown()
+        ApriMenu(frm.mnCattura)
         frm.mnLastRegion.PerformClick()
         Using salvata = Image.FromFile(Path.Combine(cartella, "Prova.bmp"))
             Assert.Equal(Imaging.ImageFormat.Bmp.Guid, salvata.RawFormat.Guid)

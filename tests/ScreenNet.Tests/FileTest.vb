@@ -35,8 +35,7 @@ Public Class FileTest
         ' Mono's clipboard answers ContainsImage but gives no image back, so under Mono only the
         ' menu's half of Paste as new is seen: the item is enabled while the clipboard holds one.
         Clipboard.SetImage(Immagine(25, 15))
-        frm.mnModifica.ShowDropDown()
-        frm.mnModifica.HideDropDown()
+        ApriMenu(frm.mnModifica)
         Assert.True(frm.mnPasteNew.Enabled)
         frm.mnPasteNew.PerformClick()
     End Sub
@@ -67,8 +66,7 @@ Public Class FileTest
         ScreenNet.My.MySettings.Default.LastFiles = ""
         ScreenNet.My.MySettings.Default.ShowCaptured = True
         ScreenNet.My.MySettings.Default.CapturedRec = New Rectangle(10, 10, 20, 10)
-        frm.mnCattura.ShowDropDown()
-        frm.mnCattura.HideDropDown()
+        ApriMenu(frm.mnCattura)
         frm.mnLastRegion.PerformClick()
         Dim img = Immagini(frm).Single
         img.Activate()
@@ -102,8 +100,7 @@ Public Class FileTest
             .CapturedRec = New Rectangle(0, 0, 50, 40)
         End With
         Try
-            frm.mnCattura.ShowDropDown()
-            frm.mnCattura.HideDropDown()
+            ApriMenu(frm.mnCattura)
             frm.mnLastRegion.PerformClick()
             Dim salvata = Path.Combine(cartella, "Cattura7.png")
             Assert.True(File.Exists(salvata))

@@ -3,8 +3,7 @@ Imports ScreenNet
 Public Class FinestreTest
 
     Private Function Voce(ByVal frm As frmScreenNet, ByVal testo As String) As ToolStripItem
-        frm.mnWindow.ShowDropDown()
-        frm.mnWindow.HideDropDown()
+        ApriMenu(frm.mnWindow)
         Return frm.mnWindow.DropDownItems.Cast(Of ToolStripItem).First(Function(v) v.Name = testo OrElse v.Text = testo)
     End Function
 

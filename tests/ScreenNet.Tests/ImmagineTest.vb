@@ -130,8 +130,7 @@ Public Class ImmagineTest
         ScreenNet.My.MySettings.Default.Autosave = False
         ScreenNet.My.MySettings.Default.ShowCaptured = True
         ScreenNet.My.MySettings.Default.CapturedRec = New Rectangle(0, 0, 30, 20)
-        frm.mnCattura.ShowDropDown()
-        frm.mnCattura.HideDropDown()
+        ApriMenu(frm.mnCattura)
         frm.mnLastRegion.PerformClick()
         Dim img = frm.MdiChildren.Cast(Of frmImage).Single
         Assert.True(img.Changed)

@@ -29,8 +29,7 @@ Public Class LinguaTest
     <Fact>
     Sub IlMenuLinguaElencaIFileLngConLeBandiere()
         Dim frm = Principale()
-        frm.mnLng.ShowDropDown()
-        frm.mnLng.HideDropDown()
+        ApriMenu(frm.mnLng)
         Dim voci = frm.mnLng.DropDownItems.Cast(Of ToolStripMenuItem).ToList
         Assert.Equal({"English", "Italian"}, voci.Select(Function(v) v.Text).OrderBy(Function(t) t))
         Assert.All(voci, Sub(v) Assert.NotNull(v.Image))
