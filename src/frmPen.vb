@@ -10,7 +10,7 @@ Public Class frmPen
         numOpacity.Value = Math.Min(Math.Max(My.Settings.PenOpacity, 0), 100)
     End Sub
 
-    Private Sub picColor_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles picColor.DoubleClick, picColor.Click
+    Private Sub picColor_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles picColor.DoubleClick
         ColorDialog1.Color = picColor.BackColor
         If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then picColor.BackColor = ColorDialog1.Color
     End Sub
