@@ -31,8 +31,8 @@ Public Class ImmagineTest
 
     <Fact>
     Sub RuotaSpostaIQuartiEScambiaLeDimensioni()
-        ' libgdiplus leaves a bitmap made in memory unflipped, so under Mono only the turns are
-        ' seen; the flips go through the same handler.
+        ' libgdiplus ignores the flips on the image window's bitmap, so under Mono only the turns
+        ' are seen; the flips go through the same handler.
         Dim frm = Principale()
         Dim img = NuovaImmagine(frm, 40, 30)
         img.Ruota90DX.PerformClick()

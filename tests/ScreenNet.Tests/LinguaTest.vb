@@ -82,4 +82,22 @@ Public Class LinguaTest
         ScreenNet.My.MySettings.Default.Language = "Italian"
     End Sub
 
+    <Fact>
+    Sub ModificaEUndoHannoITestiSuCuiSiFondeLaFinestraImmagine()
+        Dim frm = Principale()
+        Try
+            For Each lingua In {"English", "Italian"}
+                ScreenNet.My.MySettings.Default.Language = lingua
+                frm = Riavvia(frm)
+                Dim img = NuovaImmagine(frm, 40, 30)
+                Assert.Equal(img.EditToolStripMenuItem.Text, frm.mnModifica.Text, ignoreCase:=True)
+                Assert.Equal(img.UndoToolStripMenuItem.Text, frm.mnUndo.Text, ignoreCase:=True)
+                ' Mono's merge takes the main menu's Undo out but does not put the window's in, so no click reaches it: the texts are checked.
+                Assert.DoesNotContain(frm.mnUndo, frm.mnModifica.DropDownItems.Cast(Of ToolStripItem))
+            Next
+        Finally
+            ScreenNet.My.MySettings.Default.Language = "Italian"
+        End Try
+    End Sub
+
 End Class
