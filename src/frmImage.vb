@@ -45,14 +45,14 @@ Public Class frmImage
     End Sub
 
     ''' <summary>
-    ''' Shows undo slot 0, the clone made by the first UndoAdd. A Nothing value fails inside UndoAdd
-    ''' and the error is swallowed.
+    ''' Shows a copy of undo slot 0, the clone made by the first UndoAdd, so that edits made in place
+    ''' leave the base image as it was. A Nothing value fails inside UndoAdd and the error is swallowed.
     ''' </summary>
     Public WriteOnly Property setImage() As Image
         Set(ByVal value As Image)
             Try
                 UndoAdd(value)
-                PictureBox1.Image = undoImages(0)
+                PictureBox1.Image = CType(undoImages(0).Clone, Image)
                 PictureBox1.Size = value.Size
             Catch ex As Exception
             End Try
@@ -216,13 +216,13 @@ Public Class frmImage
         Me.Zoom = myZ
     End Sub
     ''' <summary>
-    ''' Restores the newest entry and shrinks the list, but never below one entry, so repeated undo
-    ''' keeps returning the base image in slot 0.
+    ''' Shows a copy of the newest entry and shrinks the list, but never below one entry, so repeated
+    ''' undo keeps returning the base image in slot 0.
     ''' </summary>
     Friend Sub Undo(ByVal sender As Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem.Click
         If undoImages Is Nothing Then Exit Sub
 
-        PictureBox1.Image = undoImages(UBound(undoImages))
+        PictureBox1.Image = CType(undoImages(UBound(undoImages)).Clone, Image)
         If UBound(undoImages) > 0 Then ReDim Preserve undoImages(UBound(undoImages) - 1)
         AbilitaPulsanti()
     End Sub
@@ -963,8 +963,10 @@ Public Class frmImage
             Dim semiTrans As SolidBrush = New SolidBrush(Color.FromArgb(myOpacity, myColor.R, myColor.G, myColor.B))
             Dim myPen As Pen = New Pen(semiTrans, Convert.ToSingle(My.Settings.PenSize))
             myPen.DashStyle = Drawing2D.DashStyle.Solid
-            h1 = Me.Height - PictureBox1.Height
-            h2 = Me.Width - PictureBox1.Width
+            ' Fitted to the window, the image is centred in the box: h1 and h2 are minus the
+            ' margins above and to the left of it, in image pixels.
+            h1 = (PictureBox1.Image.Height - PictureBox1.Height * mDelta) / 2
+            h2 = (PictureBox1.Image.Width - PictureBox1.Width * mDelta) / 2
 
             ' -1 is set on mouse up and means no stroke is in progress.
             If ptStart.X > -1 Then

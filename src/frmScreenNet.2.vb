@@ -6,11 +6,11 @@ Partial Public Class frmScreenNet
 
     Private Function GetClassName(ByVal hHandle As String) As String
         Dim sBuffer As String
-        Dim initLen As String = Nothing
+        Dim initLen As Integer
 
         sBuffer = Space(128)
-        GetClassName(hHandle, sBuffer, 128)
-        sBuffer = sBuffer.Substring(1, initLen)
+        initLen = GetClassName(hHandle, sBuffer, 128)
+        sBuffer = sBuffer.Substring(0, initLen)
 
         Return sBuffer
     End Function

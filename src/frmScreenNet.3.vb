@@ -138,6 +138,7 @@ Partial Public Class frmScreenNet
         IniWrite("ScreenNet", "LastW", My.Settings.LastSize.Width.ToString)
         IniWrite("ScreenNet", "LastH", My.Settings.LastSize.Height.ToString)
         IniWrite("ScreenNet", "SaveInLocal", mySession.SaveInLocal.ToString)
+        IniWrite("ScreenNet", "Autosave", My.Settings.Autosave.ToString)
         IniWrite("ScreenNet", "SilentStartUp", My.Settings.SilentStartUp.ToString)
         IniWrite("ScreenNet", "EnableHotKeys", My.Settings.EnableHotKeys.ToString)
         IniWrite("ScreenNet", "SilentStartUp", My.Settings.SilentStartUp.ToString)
@@ -197,7 +198,7 @@ Partial Public Class frmScreenNet
     End Function
     Private Sub MakeNotifyArea()
         Dim nMnScreen As New ToolStripMenuItem(mnScreen.Text, mnScreen.Image, AddressOf CatturaImmagine)
-        nMnScreen = ctmNotify.Items.Add(mnScreen.Text, mnScreen.Image, AddressOf CatturaImmagine)
+        nMnScreen = ctmNotify.Items.Add(mnScreen.Text, mnScreen.Image)
         nMnScreen.Name = "mnScreen"
         AddHandler nMnScreen.Click, AddressOf CatturaImmagine
     End Sub

@@ -98,14 +98,14 @@ Partial Public Class frmScreenNet
             frmForm.WindowState = FormWindowState.Minimized
         Next
     End Sub
-    Private Sub mnWindowChiudiTutte_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnWindowRiduciTutte.Click
+    Private Sub mnWindowChiudiTutte_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         'form di dialogo
         Dim frmForm As Form
         For Each frmForm In MdiChildren
             frmForm.Close()
         Next
     End Sub
-    Private Sub mnWindowSeleziona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnWindowRiduciTutte.Click
+    Private Sub mnWindowSeleziona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'form di dialogo
         Dim frmForm As Form
         For Each frmForm In MyBase.MdiChildren
@@ -400,7 +400,12 @@ Partial Public Class frmScreenNet
     'menu AID
     Private Sub mnCheckForUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnCheckForUpdate.Click, btnDownload.Click
         Application.DoEvents()
-        CheckUpdateAvailability()
+        ' An unreachable deployment server makes the check throw; the user is told why.
+        Try
+            CheckUpdateAvailability()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub CheckUpdateAvailability()

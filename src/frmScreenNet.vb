@@ -79,7 +79,7 @@ Partial Public Class frmScreenNet
     Private Declare Function SelectObject Lib "GDI32" (ByVal hDC As Integer, ByVal hObject As Integer) As Integer
     Private Declare Function DeleteDC Lib "GDI32" (ByVal hDC As Integer) As Integer
     Private Declare Function DeleteObject Lib "GDI32" (ByVal hObj As Integer) As Integer
-    Declare Function Rectangle Lib "gdi32" (ByVal hdc As Long, ByVal X1 As Long, ByVal Y1 As Long, ByVal X2 As Long, ByVal Y2 As Long) As Long
+    Declare Function Rectangle Lib "gdi32" (ByVal hdc As Integer, ByVal X1 As Integer, ByVal Y1 As Integer, ByVal X2 As Integer, ByVal Y2 As Integer) As Integer
 
     ''' <summary>
     ''' The String is used as an output buffer, so the caller must pass one already nMaxCount

@@ -94,11 +94,13 @@ Public Class frmTesto
             .Font = theFont
             .FontMustExist = True
             .ShowColor = True
+            .Color = theColor
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 theFont = .Font
                 ' ShowColor is on, so the colour picked with the font also becomes the text
-                ' colour.
-                theColor = .Color
+                ' colour. The dialog has no alpha, so the text keeps its own transparency.
+                theColor = Color.FromArgb(theColor.A, .Color)
+                picColor.BackColor = theColor
                 Preview()
             End If
         End With

@@ -67,6 +67,8 @@ Public Class frmUpdate
     End Sub
 
     Private Sub btnDownload_Click(sender As System.Object, e As System.EventArgs) Handles btnDownload.Click
+        ' A download already running goes on; WebClient takes one at a time.
+        If TCP.IsBusy Then Return
         If txtToSave.Text = "" Then
             txtToSave.Text = My.Application.Info.DirectoryPath
         End If
@@ -98,8 +100,7 @@ Public Class frmUpdate
         myUrl = Path.Combine(myUrl, NewVersion.FileName)
 
         Dim UriUpdate As New Uri(myUrl)
-        ' Returns at once; WebClient raises the progress and completion events on the UI thread. A
-        ' second call while busy throws NotSupportedException.
+        ' Returns at once; WebClient raises the progress and completion events on the UI thread.
         TCP.DownloadFileAsync(UriUpdate, My.Settings.FolderNameDownload)
 
     End Sub
@@ -109,6 +110,11 @@ Public Class frmUpdate
             ProgressBar1.Value = 0
         Else
             ProgressBar1.Value = 0
+            ' A failed download shows why and leaves no partial file behind.
+            If e.Error IsNot Nothing Then
+                File.Delete(My.Settings.FolderNameDownload)
+                MsgBox(e.Error.Message)
+            End If
         End If
     End Sub
 

@@ -41,7 +41,7 @@ Public Class AggiornamentoTest
 
     ''' <summary>
     ''' What CheckUpdateAvailability does outside a ClickOnce install. Mono has no
-    ''' System.Deployment, so there mnCheckForUpdate_Click itself fails to compile at run time.
+    ''' System.Deployment, so there mnCheckForUpdate_Click only shows that error.
     ''' </summary>
     Private Sub ApriAggiornamenti()
         Dim frm As New frmUpdate
@@ -61,6 +61,8 @@ Public Class AggiornamentoTest
     Sub ControllaMostraLaVersioneEScaricaIlFile()
         Indirizzo("http://127.0.0.1:" & porta & "/")
         Dim destinazione = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & ".zip")
+        Dim zip = Path.Combine(sito, "download", "ScreenNet-1.1.0.zip")
+        Dim attesi = File.ReadAllBytes(zip)
         Using d As New Dialoghi
             d.Quando(Of frmUpdate)(Sub(f)
                                        Assert.EndsWith(" " & ScreenNet.My.MyProject.Application.Info.Version.ToString, f.lblVersionCurrentText.Text)
@@ -70,16 +72,26 @@ Public Class AggiornamentoTest
                                        f.txtToSave.Text = destinazione
                                        f.btnDownload.PerformClick()
                                        Dim fine = Now.AddSeconds(10)
-                                       While Now < fine AndAlso Not (File.Exists(destinazione) AndAlso New FileInfo(destinazione).Length = New FileInfo(Path.Combine(sito, "download", "ScreenNet-1.1.0.zip")).Length)
+                                       While Now < fine AndAlso Not (File.Exists(destinazione) AndAlso New FileInfo(destinazione).Length = attesi.Length)
                                            Attendi(100)
                                        End While
                                        Attendi(300)
+                                       ' A download that fails says why and leaves no file.
+                                       File.Delete(zip)
+                                       f.txtToSave.Text = destinazione & ".2"
+                                       f.btnDownload.PerformClick()
+                                       fine = Now.AddSeconds(10)
+                                       While Now < fine AndAlso d.Messaggi.Count = 0
+                                           Attendi(100)
+                                       End While
                                        f.btnAnnulla.PerformClick()
-                                   End Sub)
+                                   End Sub).Messaggio()
             ApriAggiornamenti()
             Assert.True(d.Finiti)
+            Assert.Contains("404", d.Messaggi.Single)
         End Using
-        Assert.Equal(File.ReadAllBytes(Path.Combine(sito, "download", "ScreenNet-1.1.0.zip")), File.ReadAllBytes(destinazione))
+        Assert.Equal(attesi, File.ReadAllBytes(destinazione))
+        Assert.False(File.Exists(destinazione & ".2"))
     End Sub
 
     ''' <summary>
@@ -130,6 +142,8 @@ Public Class AggiornamentoTest
                                        f.txtToSave.Text = destinazione
                                        f.btnDownload.PerformClick()
                                        Attendi(500)
+                                       ' A second press while it runs leaves it running.
+                                       f.btnDownload.PerformClick()
                                        f.btnAnnulla.PerformClick()
                                        Attendi(1000)
                                        testo = f.btnAnnulla.Text

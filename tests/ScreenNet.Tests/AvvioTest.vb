@@ -18,6 +18,7 @@ Public Class AvvioTest
         frm.Size = New Size(700, 500)
         ScreenNet.My.MySettings.Default.FileNameDefault = "=""Riavvio""###"
         ScreenNet.My.MySettings.Default.Language = "English"
+        ScreenNet.My.MySettings.Default.Autosave = True
         HotKeys.FullScreen.htModifiers = MOD_CONTROL
         HotKeys.FullScreen.hotKeyChar = Keys.F5
         frm.Close()
@@ -28,6 +29,7 @@ Public Class AvvioTest
         ' Next start: values changed meanwhile come back from the INI file.
         ScreenNet.My.MySettings.Default.FileNameDefault = "altro"
         ScreenNet.My.MySettings.Default.Language = "Italian"
+        ScreenNet.My.MySettings.Default.Autosave = False
         ScreenNet.My.MySettings.Default.LastSize = New Size(300, 300)
         HotKeys.FullScreen.hotKeyChar = Keys.None
         Try
@@ -35,12 +37,14 @@ Public Class AvvioTest
             frm.Show()
             Assert.Equal("=""Riavvio""###", ScreenNet.My.MySettings.Default.FileNameDefault)
             Assert.Equal("English", ScreenNet.My.MySettings.Default.Language)
+            Assert.True(ScreenNet.My.MySettings.Default.Autosave)
             Assert.Equal(New Size(700, 500), frm.Size)
             Assert.Equal("Ctr+F5", frm.mnScreen.ShortcutKeyDisplayString)
             Assert.Equal("Full screen", frm.mnScreen.Text)
         Finally
             HotKeys.FullScreen.hotKeyChar = Keys.None
             ScreenNet.My.MySettings.Default.Language = "Italian"
+            ScreenNet.My.MySettings.Default.Autosave = False
             Chiama(frm, "LinguaCambia", "Italian", False)
         End Try
     End Sub

@@ -28,6 +28,10 @@ Public Class FinestreTest
         Voce(frm, a.Text).PerformClick()
         Assert.Equal(FormWindowState.Normal, a.WindowState)
         Assert.Equal(FormWindowState.Minimized, b.WindowState)
+        ' The designer's own Riduci tutte only minimizes.
+        frm.mnWindowRiduciTutte.PerformClick()
+        Assert.True(a.WindowState = FormWindowState.Minimized AndAlso b.WindowState = FormWindowState.Minimized)
+        Assert.Equal(2, frm.MdiChildren.Length)
 
         Voce(frm, "mnWindowChiudi").PerformClick()
         Assert.Empty(frm.MdiChildren)

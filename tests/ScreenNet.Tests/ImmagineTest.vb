@@ -27,6 +27,9 @@ Public Class ImmagineTest
         img.UndoToolStripMenuItem.PerformClick()
         Assert.Equal(New Size(40, 30), img.PictureBox1.Image.Size)
         Assert.False(frm.btnUndo.Enabled)
+        ' At the base image the window's Undo gives it back as it was opened.
+        img.Undo(img.UndoToolStripMenuItem, EventArgs.Empty)
+        Assert.Equal(Color.Red.ToArgb, Pixel(img, 5, 5).ToArgb)
     End Sub
 
     <Fact>
@@ -100,15 +103,27 @@ Public Class ImmagineTest
         Dim frm = Principale()
         Dim img = NuovaImmagine(frm, 200, 100)
         frm.tsZoom100.PerformClick()
+        Dim colore = Color.FromArgb(128, 0, 0, 255)
+        ScreenNet.My.MySettings.Default.TextColor = colore
+        Dim carattere As New Font("Verdana", 32.0!, FontStyle.Bold)
+        ScreenNet.My.MySettings.Default.TextFont = carattere
         Using d As New Dialoghi
             d.Quando(Of frmTesto)(Sub(f)
                                       f.TextBox1.Text = "ScreenNet"
+                                      f.Button2.PerformClick()
+                                      Assert.Equal(colore.ToArgb, f.picColor.BackColor.ToArgb)
                                       f.btnOk.PerformClick()
                                   End Sub)
+            ' Mono's font dialog: the font is confirmed, the colour left as offered.
+            d.Quando(Of Form)(Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
             frm.btnTextConfig.PerformClick()
             Assert.True(d.Finiti)
         End Using
         Assert.Equal("ScreenNet", ScreenNet.My.MySettings.Default.LastText)
+        Assert.Equal(colore.ToArgb, ScreenNet.My.MySettings.Default.TextColor.ToArgb)
+        ' Without Verdana, Mono's dialog gives back a small font of its own; the text below keeps
+        ' the program's default one.
+        ScreenNet.My.MySettings.Default.TextFont = carattere
         Assert.Equal(ScreenNetStatus.Text, img.Status)
         Dim prima = New Bitmap(img.PictureBox1.Image)
         Evento(img.PictureBox1, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 110, 10, 0))
@@ -121,6 +136,8 @@ Public Class ImmagineTest
         ' Only the last preview stays: nothing was drawn where the mouse passed first.
         Assert.Equal(prima.GetPixel(195, 60).ToArgb, dopo.GetPixel(195, 60).ToArgb)
         img.UndoToolStripMenuItem.PerformClick()
+        Assert.Equal(prima.GetPixel(20, 25).ToArgb, Pixel(img, 20, 25).ToArgb)
+        img.Undo(img.UndoToolStripMenuItem, EventArgs.Empty)
         Assert.Equal(prima.GetPixel(20, 25).ToArgb, Pixel(img, 20, 25).ToArgb)
     End Sub
 

@@ -74,6 +74,29 @@ Public Class PennaTest
     End Sub
 
     <Fact>
+    Sub AdattataAllaFinestraLaPennaDisegnaSottoIlPuntatore()
+        Dim frm = Principale()
+        With ScreenNet.My.MySettings.Default
+            .PenColor = Color.Blue
+            .PenSize = 20
+            .PenOpacity = 100
+        End With
+        Dim img = NuovaImmagine(frm, 1600, 400)
+        If Not img.fitToScreen Then frm.tsFitToScreen.PerformClick()
+        Attendi(100)
+        Assert.True(img.fitToScreen)
+        frm.btnEdit.PerformButtonClick()
+        ' The image is centred in the box, with empty bands above and below it.
+        Dim scala = Math.Min(img.PictureBox1.Width / 1600, img.PictureBox1.Height / 400)
+        Dim y = CInt(100 * scala + (img.PictureBox1.Height - 400 * scala) / 2)
+        Evento(img.PictureBox1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(150 * scala), y, 0))
+        Evento(img.PictureBox1, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, CInt(250 * scala), y, 0))
+        Evento(img.PictureBox1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt(250 * scala), y, 0))
+        Assert.Equal(Color.Blue.ToArgb, Pixel(img, 200, 100).ToArgb)
+        frm.btnEdit.PerformButtonClick()
+    End Sub
+
+    <Fact>
     Sub AboutMostraNomeVersioneETesti()
         Dim frm = Principale()
         Using d As New Dialoghi
