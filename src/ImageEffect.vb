@@ -41,6 +41,7 @@ ByVal img As Image, ByVal cm As ColorMatrix) As Boolean
             gr.DrawImage(obm, rect, 0, 0, img.Width, img.Height, _
                 GraphicsUnit.Pixel, attributes)
             gr.Dispose()
+            obm.Dispose() : attributes.Dispose()
             Return True
         Catch ex As Exception
             Return False

@@ -152,7 +152,7 @@ Public Class frmImage
                     RaiseEvent ZoomChanged(Me.Zoom, Me.mnZoomFit.Checked)
                     Exit Property
             End Select
-            If Val(lActualZoom) < 10 Then lActualZoom = 10
+            If Val(lActualZoom) < 10 Then lActualZoom = 10 : Value = 10
 
             With PictureBox1
                 .SuspendLayout()
@@ -233,6 +233,7 @@ Public Class frmImage
         ' Stretches the whole image to the target size without keeping the aspect ratio, so
         ' 800×600 to 400×400 squeezes it horizontally.
         newGraphic.DrawImage(newImage, 0, 0, NewBitmap.Width, NewBitmap.Height)
+        newGraphic.Dispose() : newImage.Dispose()
 
         Return NewBitmap
     End Function
@@ -521,7 +522,7 @@ Public Class frmImage
     Private Sub frmImage_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             ' A lone Ctrl or Shift leaves the cursor alone.
-            Case Keys.Control, Keys.Shift
+            Case Keys.ControlKey, Keys.ShiftKey
                 Exit Sub
             Case Keys.Escape
                 ' Escape during text placement drops the preview and shows the image from before
@@ -809,8 +810,9 @@ Public Class frmImage
             Dim I As Integer
             myL = .Filter.Split("|")
             For I = LBound(myL) To UBound(myL)
-                If myL(I).ToUpper.Contains(.DefaultExt) Then
-                    .FilterIndex = I
+                If myL(I).ToUpper.Contains(.DefaultExt.ToUpper) Then
+                    ' Each filter is a text and a pattern, and filter numbers start at 1.
+                    .FilterIndex = I \ 2 + 1
                     Exit For
                 End If
             Next
@@ -978,6 +980,7 @@ Public Class frmImage
 
                 PictureBox1.Refresh()
             End If
+            g.Dispose() : myPen.Dispose() : semiTrans.Dispose()
             ' Each move draws only the segment from the previous point, so a stroke is a chain of
             ' short lines.
             ptStart = e.Location

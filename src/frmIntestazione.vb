@@ -30,6 +30,7 @@ Public Class frmIntestazione
         If chkData.Checked Or chkOra.Checked Or chkPc.Checked Or chkUser.Checked Then
             Dim FFont2 As New Font("Verdiana", 10, FontStyle.Bold)
             i2 = FFont2.Height
+            FFont2.Dispose()
 
         End If
         ' Strip height is the details line plus two rows of the large font. With no detail ticked
@@ -41,6 +42,7 @@ Public Class frmIntestazione
         g.Clear(picSfondo.BackColor)
         g.Dispose()
         PictureBox1.Height = i1
+        fFont.Dispose()
         fFont = New Font("Verdiana", 10, FontStyle.Bold)
         If chkPc.Checked Then
             ' The separator is added only once some text exists, so ticked details always join in
@@ -63,7 +65,9 @@ Public Class frmIntestazione
 
         ' With nothing ticked, sTesto is still Nothing here.
         Template = CreateText(Template, sTesto, New Point(0, 0), Color.Black, fFont, False)
+        fFont.Dispose()
         Template = CreateText(Template, s2, New Point(0, i2), picFontColor.BackColor, Nothing, False)
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Template
 
 

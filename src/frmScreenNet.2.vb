@@ -58,6 +58,7 @@ Partial Public Class frmScreenNet
         ' Screen pixels starting at winRec.X, winRec.Y are copied to the bitmap origin, so a
         ' rectangle at (100, 50) sized 200x80 gives a 200x80 image.
         graphicImage.CopyFromScreen(winRec.X, winRec.Y, 0, 0, theSizeOfTheCapturedArea, CopyPixelOperation.SourceCopy)
+        graphicImage.Dispose()
         Return myScreenShot
     End Function
 #End Region

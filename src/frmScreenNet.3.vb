@@ -276,6 +276,7 @@ Partial Public Class frmScreenNet
         End With
         ' The rectangle is read before Dispose releases the overlay.
         myRec = myFrm.theRec
+        myFrm.BackgroundImage.Dispose()
         myFrm.Dispose()
         If Not My.Settings.IncludeProgram Then Me.Hide()
         ' Hiding, then waiting WaitTime and pumping messages, lets the screen repaint so this form
@@ -293,7 +294,7 @@ Partial Public Class frmScreenNet
         Threading.Thread.Sleep(CInt(My.Settings.WaitTime))
         Me.Show()
         Me.Focus()
-        If Not myBmp Is Nothing Then Autosave(myBmp, Nothing)
+        If Not myBmp Is Nothing Then Autosave(myBmp, Nothing) : myBmp.Dispose()
     End Sub
     Private Sub CatturaImmagine(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnScreen.Click, mnActive.Click, btnCattura.ButtonClick, _
     btnScreen.Click, btnActive.Click, btnArea.Click, btnWallpaper.Click, btnLastRegion.Click, mnWallpaper.Click, mnActiveNofify.Click, _

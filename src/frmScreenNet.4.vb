@@ -190,7 +190,7 @@ Partial Public Class frmScreenNet
         Dim frmD As Form = Nothing
         ' While the config dialog is open, the tray action only brings that dialog forward.
         For Each frmOwned As Form In Me.OwnedForms
-            If frmOwned Is My.Forms.m_frmConfig Then
+            If TypeOf frmOwned Is frmConfig Then
                 frmD = frmOwned
                 Exit For
             End If
@@ -418,7 +418,7 @@ Partial Public Class frmScreenNet
                 Dim di As System.Deployment.Application.UpdateCheckInfo = My.Application.Deployment.CheckForDetailedUpdate()
                 Dim iSize As Long = di.UpdateSizeBytes
                 ' The size is divided by 1024 and truncated; for example 3,000,000 becomes 2929.
-                If MsgBox(getMessage(30, "Message") & vbCrLf & "(" & getMessage(31, "Message") & Int(iSize / 1024).ToString & " Bytes)", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, getMessage(35, "Message")) = MsgBoxResult.Yes Then
+                If MsgBox(getMessage(30, "Message") & vbCrLf & "(" & getMessage(31, "Message") & Int(iSize / 1024).ToString & " KB)", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, getMessage(35, "Message")) = MsgBoxResult.Yes Then
                     My.Application.Deployment.Update()
                     ' The downloaded version runs only after a restart, so restarting is offered
                     ' but not forced.
@@ -469,6 +469,7 @@ mnFeedBack.Click, mnHomePage.Click
         ' The current wallpaper path is read from the per-user desktop settings in the registry.
         key = My.Computer.Registry.CurrentUser.OpenSubKey("Control Panel\Desktop", False)
         path = key.GetValue("Wallpaper")
+        key.Close()
 
         ' A missing or unreadable wallpaper file ends up in the message below. The image only
         ' opens in a window, without autosave or clipboard.

@@ -636,7 +636,7 @@ Partial Class frmScreenNet
         '
         'mnAutoSavePrompt
         '
-        Me.mnAutoSavePrompt.Checked = My.MySettings.Default.Autosave
+        Me.mnAutoSavePrompt.Checked = My.MySettings.Default.AutoSavePrompt
         Me.mnAutoSavePrompt.Name = "mnAutoSavePrompt"
         Me.mnAutoSavePrompt.Size = New System.Drawing.Size(242, 22)
         Me.mnAutoSavePrompt.Text = "Salvataggio automatico (conferma)"
@@ -798,7 +798,7 @@ Partial Class frmScreenNet
         '
         'mnAutosavePromptNotify
         '
-        Me.mnAutosavePromptNotify.Checked = My.MySettings.Default.IncludeProgram
+        Me.mnAutosavePromptNotify.Checked = My.MySettings.Default.AutoSavePrompt
         Me.mnAutosavePromptNotify.Name = "mnAutosavePromptNotify"
         Me.mnAutosavePromptNotify.Size = New System.Drawing.Size(242, 22)
         Me.mnAutosavePromptNotify.Text = "Salvataggio automatico (conferma)"

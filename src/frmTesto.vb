@@ -19,9 +19,12 @@ Public Class frmTesto
 
         ' The caption is drawn on a fresh blank image each time, so earlier text never builds up
         ' in the preview.
+        If picPreview.Image IsNot Nothing Then picPreview.Image.Dispose()
         picPreview.Image = getBlankImage(Me.picPreview, Color.White)
+        Dim vuota As Image = picPreview.Image
         picPreview.Image = CreateText(picPreview.Image, TextBox1.Text, _
          ptDraw, theColor, theFont, chkWater.Checked)
+        vuota.Dispose()
 
         ' With the defaults this shows "Verdana, 32".
         lblFont.Text = theFont.Name & ", " & theFont.Size
@@ -37,6 +40,7 @@ Public Class frmTesto
 
         getBlankImage = theImage.Clone
         g.Dispose()
+        theImage.Dispose()
 
     End Function
 

@@ -83,7 +83,7 @@ Public Class frmUpdate
             Else
                 ' An existing folder is not a file name, so the user picks one and must press
                 ' Download again.
-                If fi.Attributes = FileAttributes.Directory Then
+                If Directory.Exists(fi.FullName) Then
                     txtToSave.Text = ScegliFile()
                     Return
                 End If
@@ -118,6 +118,10 @@ Public Class frmUpdate
         End If
     End Sub
 
+
+    Private Sub frmUpdate_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        TCP.CancelAsync()
+    End Sub
 
     Private Sub TCP_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles TCP.DownloadProgressChanged
         ' The percentage runs 0 to 100, matching the bar's default Maximum; 512,000 of 2,048,000
