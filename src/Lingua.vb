@@ -11,9 +11,7 @@ Module Lingua
         Dim st2 As String
         Dim ii As Integer
 
-        Dim sForm As String = Nothing
         If Section Is Nothing Then
-            sForm = TypeName(myObj.FindForm.Name)
             ' Drops the first three characters of the form name, so shorter names throw.
             Section = myObj.FindForm.Name.Substring(3) ' frm
         End If
@@ -46,9 +44,7 @@ Module Lingua
         Dim ii As Integer
         Dim str1, str2 As String
 
-        Dim sForm As String = Nothing
         If Section Is Nothing Then
-            sForm = TypeName(myObj.FindForm.Name)
             Section = myObj.FindForm.Name.Substring(3) ' frm
         End If
 

@@ -142,8 +142,8 @@ Public Class frmImage
         Set(ByVal Value As Integer)
             ' Caps at 600. Values 1–9 are ignored outright. 0 and -1 go through ZoomFitToWindow
             ' instead of sizing the box.
-            If Val(Value) > 600 Then Value = 600
-            If (Val(Value) > -1 And Val(Value) < 10) Then Exit Property
+            If Value > 600 Then Value = 600
+            If (Value > -1 And Value < 10) Then Exit Property
             lActualZoom = Value
 
             Select Case lActualZoom
@@ -152,7 +152,7 @@ Public Class frmImage
                     RaiseEvent ZoomChanged(Me.Zoom, Me.mnZoomFit.Checked)
                     Exit Property
             End Select
-            If Val(lActualZoom) < 10 Then lActualZoom = 10 : Value = 10
+            If lActualZoom < 10 Then lActualZoom = 10 : Value = 10
 
             With PictureBox1
                 .SuspendLayout()
@@ -574,7 +574,7 @@ Public Class frmImage
         Me.BringToFront()
     End Sub
 
-    Private Sub setZoom(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnZoom200.Click, mnZoom25.Click, mnZoom50.Click, mnZoom100.Click, mnZoom200.Click, mnZoom300.Click, mnZoom500.Click, mnZoom900.Click
+    Private Sub setZoom(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnZoom200.Click, mnZoom25.Click, mnZoom50.Click, mnZoom100.Click, mnZoom300.Click, mnZoom500.Click, mnZoom900.Click
         ' Only the check marks change here.
         ZoomTogliCheck(sender, e)
     End Sub
@@ -816,8 +816,7 @@ Public Class frmImage
                     Exit For
                 End If
             Next
-            Dim Rslt = .ShowDialog()
-            If Rslt = Windows.Forms.DialogResult.Cancel Then Return Nothing
+            If .ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return Nothing
             If .FileName = "" Then Return Nothing
             Return .FileName
         End With
@@ -963,7 +962,7 @@ Public Class frmImage
             Dim myOpacity As Single = 2.55 * My.Settings.PenOpacity
 
             Dim semiTrans As SolidBrush = New SolidBrush(Color.FromArgb(myOpacity, myColor.R, myColor.G, myColor.B))
-            Dim myPen As Pen = New Pen(semiTrans, Convert.ToSingle(My.Settings.PenSize))
+            Dim myPen As Pen = New Pen(semiTrans, My.Settings.PenSize)
             myPen.DashStyle = Drawing2D.DashStyle.Solid
             ' Fitted to the window, the image is centred in the box: h1 and h2 are minus the
             ' margins above and to the left of it, in image pixels.
@@ -975,7 +974,7 @@ Public Class frmImage
                 If Me.fitToScreen Then
                     g.DrawLine(myPen, ptStart.X * mDelta + h2, ptStart.Y * mDelta + h1, (e.Location.X * mDelta) + h2, (e.Location.Y * mDelta) + h1)
                 Else
-                    g.DrawLine(myPen, CSng(ptStart.X * mDelta), CSng(ptStart.Y * mDelta), CSng(e.Location.X * mDelta), CSng(e.Location.Y * mDelta))
+                    g.DrawLine(myPen, ptStart.X * mDelta, ptStart.Y * mDelta, e.Location.X * mDelta, e.Location.Y * mDelta)
                 End If
 
                 PictureBox1.Refresh()

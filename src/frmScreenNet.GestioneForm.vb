@@ -1,7 +1,5 @@
 Partial Public Class frmScreenNet
     Inherits System.Windows.Forms.Form
-#Region "myVar"
-#End Region
 #Region "WindowUnderCursor"
 
     Private Function GetClassName(ByVal hHandle As String) As String
@@ -54,10 +52,9 @@ Partial Public Class frmScreenNet
         ' bitmap.
         Dim myScreenShot As New Bitmap(winRec.Width, winRec.Height)
         Dim graphicImage As Graphics = System.Drawing.Graphics.FromImage(myScreenShot)
-        Dim theSizeOfTheCapturedArea As New Size(winRec.Width, winRec.Height)
         ' Screen pixels starting at winRec.X, winRec.Y are copied to the bitmap origin, so a
         ' rectangle at (100, 50) sized 200x80 gives a 200x80 image.
-        graphicImage.CopyFromScreen(winRec.X, winRec.Y, 0, 0, theSizeOfTheCapturedArea, CopyPixelOperation.SourceCopy)
+        graphicImage.CopyFromScreen(winRec.X, winRec.Y, 0, 0, winRec.Size, CopyPixelOperation.SourceCopy)
         graphicImage.Dispose()
         Return myScreenShot
     End Function
@@ -123,25 +120,21 @@ Partial Public Class frmScreenNet
         End If
 
         Dim pBox = frm.PictureBox1
-        tsImageSize.Text = pBox.Image.Size.ToString
         tsImageSize.Text = "Size: " & pBox.Image.Width & " x " & pBox.Image.Height
         ' GetPixelFormatSize gives bits per pixel, so a Format32bppArgb image shows "Colors: 32".
         tsImageColor.Text = "Colors: " & Image.GetPixelFormatSize(pBox.Image.PixelFormat).ToString
         tsImageRes.Text = "Image resolution: " & pBox.Image.HorizontalResolution & " * " & pBox.Image.VerticalResolution
-        pBox = Nothing
 
         mdiChild_ZoomChanged(frm.Zoom, frm.fitToScreen)
 
         ToolBarImmagine(True)
 
         ' activeFrm is set only after the status bar has been updated for this child.
-        activeFrm = DirectCast(sender, frmImage)
+        activeFrm = frm
     End Sub
 
     ''' <summary>Mostra lo zoom dell'immagine contenuta nell'anteprima corrente</summary>
     Private Sub mdiChild_ZoomChanged(theZoom As Integer, fitToScreen As Boolean)
-        tsImageZoom.Text = theZoom.ToString & " %"
-
         tsImageZoom.Text = theZoom.ToString & " %"
         tsFitToScreen.Checked = fitToScreen
     End Sub
@@ -159,8 +152,7 @@ Partial Public Class frmScreenNet
     Private Function getNewName() As String
         ' nForms is incremented before use, so each call returns a different name.
         nForms += 1
-        Dim newName = "NewFile_" & nForms
-        Return newName
+        Return "NewFile_" & nForms
     End Function
 
     Private Sub frmScreenNet_ClientSizeChanged(sender As Object, e As EventArgs) Handles Me.ClientSizeChanged
@@ -182,7 +174,7 @@ Partial Public Class frmScreenNet
             ' in the message below.
             Dim fileName = DirectCast(e.Data.GetData(DataFormats.FileDrop), Array)(0).ToString
             ' Image.FromFile keeps the file locked until the image is disposed.
-            Dim aImg As Image = DirectCast(Image.FromFile(fileName), Image)
+            Dim aImg As Image = Image.FromFile(fileName)
             NuovaForm(aImg, fileName)
         Catch ex As Exception
             MessageBox.Show("Errore durante il Drag & Drop del file. Verificare che il formato sia riconosciuto!")

@@ -20,20 +20,19 @@ Partial Public Class frmScreenNet
         My.Settings.LastSize = New Size(IniRead("ScreenNet", "LastW", Me.Width.ToString, Nothing), IniRead("ScreenNet", "LastH", Me.Height.ToString, Nothing))
         My.Settings.SilentStartUp = IniRead("ScreenNet", "SilentStartUp", False, Nothing)
         My.Settings.EnableHotKeys = IniRead("ScreenNet", "EnableHotKeys", False, Nothing)
-        My.Settings.SilentStartUp = IniRead("ScreenNet", "SilentStartUp", My.Settings.SilentStartUp, Nothing)
         My.Settings.Language = IniRead("ScreenNet", "Language", "Italian", Nothing)
         Dim parts() As String = Nothing
         ' Each shortcut is stored as "modifiers+keycode", the format FileIniSave writes. An empty
         ' entry splits into a single empty element.
-        parts = IniRead("ShortKey", "FullScreen", "", Nothing).ToString.Split(CType("+", Char))
+        parts = IniRead("ShortKey", "FullScreen", "", Nothing).Split("+"c)
         ShortKeyGet(HotKeys.FullScreen, parts)
-        parts = IniRead("ShortKey", "ActiveWindow", "", Nothing).ToString.Split(CType("+", Char))
+        parts = IniRead("ShortKey", "ActiveWindow", "", Nothing).Split("+"c)
         ShortKeyGet(HotKeys.ActiveWindow, parts)
-        parts = IniRead("ShortKey", "Area", "", Nothing).ToString.Split(CType("+", Char))
+        parts = IniRead("ShortKey", "Area", "", Nothing).Split("+"c)
         ShortKeyGet(HotKeys.Area, parts)
-        parts = IniRead("ShortKey", "Rectangle", "", Nothing).ToString.Split(CType("+", Char))
+        parts = IniRead("ShortKey", "Rectangle", "", Nothing).Split("+"c)
         ShortKeyGet(HotKeys.Recta, parts)
-        parts = IniRead("ShortKey", "LastRegion", "", Nothing).ToString.Split(CType("+", Char))
+        parts = IniRead("ShortKey", "LastRegion", "", Nothing).Split("+"c)
         ShortKeyGet(HotKeys.LastRegion, parts)
     End Sub
     ''' <summary>
@@ -59,8 +58,8 @@ Partial Public Class frmScreenNet
     ''' </summary>
     Friend Sub VisualizzaShortKeys()
         Dim tmp As String = ""
-        If (HotKeys.FullScreen.htModifiers And 2) Then tmp = tmp & "Ctr+"
-        If (HotKeys.FullScreen.htModifiers And 4) Then tmp = tmp & "Shift+"
+        If (HotKeys.FullScreen.htModifiers And MOD_CONTROL) Then tmp = tmp & "Ctr+"
+        If (HotKeys.FullScreen.htModifiers And MOD_SHIFT) Then tmp = tmp & "Shift+"
         ' Without a key, the label is cleared even when modifier bits are set.
         If HotKeys.FullScreen.hotKeyChar = Keys.None Then
             tmp = ""
@@ -71,8 +70,8 @@ Partial Public Class frmScreenNet
         mnScreenNotify.ShortcutKeyDisplayString = tmp
         btnScreen.ShortcutKeyDisplayString = tmp
         tmp = ""
-        If (HotKeys.ActiveWindow.htModifiers And 2) Then tmp = tmp & "Ctr+"
-        If (HotKeys.ActiveWindow.htModifiers And 4) Then tmp = tmp & "Shift+"
+        If (HotKeys.ActiveWindow.htModifiers And MOD_CONTROL) Then tmp = tmp & "Ctr+"
+        If (HotKeys.ActiveWindow.htModifiers And MOD_SHIFT) Then tmp = tmp & "Shift+"
         If HotKeys.ActiveWindow.hotKeyChar = Keys.None Then
             tmp = ""
         Else
@@ -82,8 +81,8 @@ Partial Public Class frmScreenNet
         mnActiveNofify.ShortcutKeyDisplayString = tmp
         btnActive.ShortcutKeyDisplayString = tmp
         tmp = ""
-        If (HotKeys.Area.htModifiers And 2) Then tmp = tmp & "Ctr+"
-        If (HotKeys.Area.htModifiers And 4) Then tmp = tmp & "Shift+"
+        If (HotKeys.Area.htModifiers And MOD_CONTROL) Then tmp = tmp & "Ctr+"
+        If (HotKeys.Area.htModifiers And MOD_SHIFT) Then tmp = tmp & "Shift+"
         If HotKeys.Area.hotKeyChar = Keys.None Then
             tmp = ""
         Else
@@ -94,8 +93,8 @@ Partial Public Class frmScreenNet
         btnArea.ShortcutKeyDisplayString = tmp
 
         tmp = ""
-        If (HotKeys.LastRegion.htModifiers And 2) Then tmp = tmp & "Ctr+"
-        If (HotKeys.LastRegion.htModifiers And 4) Then tmp = tmp & "Shift+"
+        If (HotKeys.LastRegion.htModifiers And MOD_CONTROL) Then tmp = tmp & "Ctr+"
+        If (HotKeys.LastRegion.htModifiers And MOD_SHIFT) Then tmp = tmp & "Shift+"
         If HotKeys.LastRegion.hotKeyChar = Keys.None Then
             tmp = ""
         Else
@@ -105,8 +104,8 @@ Partial Public Class frmScreenNet
         mnLastRegionNotify.ShortcutKeyDisplayString = tmp
         btnLastRegion.ShortcutKeyDisplayString = tmp
         tmp = ""
-        If (HotKeys.Recta.htModifiers And 2) Then tmp = tmp & "Ctr+"
-        If (HotKeys.Recta.htModifiers And 4) Then tmp = tmp & "Shift+"
+        If (HotKeys.Recta.htModifiers And MOD_CONTROL) Then tmp = tmp & "Ctr+"
+        If (HotKeys.Recta.htModifiers And MOD_SHIFT) Then tmp = tmp & "Shift+"
         If HotKeys.Recta.hotKeyChar = Keys.None Then
             tmp = ""
         Else
@@ -133,7 +132,6 @@ Partial Public Class frmScreenNet
     End Sub
 
     Private Sub FileIniSave()
-        Dim myFI As New FileInfo(Path.Combine(My.Application.Info.DirectoryPath, My.Application.Info.AssemblyName & ".ini"))
         IniWrite("ScreenNet", "FileNameDefault", My.Settings.FileNameDefault)
         IniWrite("ScreenNet", "LastW", My.Settings.LastSize.Width.ToString)
         IniWrite("ScreenNet", "LastH", My.Settings.LastSize.Height.ToString)
@@ -141,8 +139,7 @@ Partial Public Class frmScreenNet
         IniWrite("ScreenNet", "Autosave", My.Settings.Autosave.ToString)
         IniWrite("ScreenNet", "SilentStartUp", My.Settings.SilentStartUp.ToString)
         IniWrite("ScreenNet", "EnableHotKeys", My.Settings.EnableHotKeys.ToString)
-        IniWrite("ScreenNet", "SilentStartUp", My.Settings.SilentStartUp.ToString)
-        IniWrite("ScreenNet", "Language", My.Settings.Language.ToString)
+        IniWrite("ScreenNet", "Language", My.Settings.Language)
 
         ' The key is written as its numeric Keys value so that ShortKeyGet can read it back with
         ' IsNumeric. The section and key names must match FileIniLoad: "Rectangle" maps to
@@ -197,8 +194,7 @@ Partial Public Class frmScreenNet
         End Try
     End Function
     Private Sub MakeNotifyArea()
-        Dim nMnScreen As New ToolStripMenuItem(mnScreen.Text, mnScreen.Image, AddressOf CatturaImmagine)
-        nMnScreen = ctmNotify.Items.Add(mnScreen.Text, mnScreen.Image)
+        Dim nMnScreen As ToolStripMenuItem = ctmNotify.Items.Add(mnScreen.Text, mnScreen.Image)
         nMnScreen.Name = "mnScreen"
         AddHandler nMnScreen.Click, AddressOf CatturaImmagine
     End Sub
@@ -254,11 +250,9 @@ Partial Public Class frmScreenNet
     End Sub
     Private Sub btnArea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnArea.Click
         Dim myFrm As frmGrap
-        Dim myChild As Form
         Dim myRec As Rectangle
         Me.KeyPreview = False
         myFrm = New frmGrap()
-        myChild = Nothing
         oldState = Me.WindowState
         Application.DoEvents()
         With myFrm
@@ -281,7 +275,7 @@ Partial Public Class frmScreenNet
         If Not My.Settings.IncludeProgram Then Me.Hide()
         ' Hiding, then waiting WaitTime and pumping messages, lets the screen repaint so this form
         ' is not in the capture.
-        Threading.Thread.Sleep(CInt(My.Settings.WaitTime))
+        Threading.Thread.Sleep(My.Settings.WaitTime)
         Application.DoEvents()
         Dim myBmp As Image = Nothing
         ' A width of 0 means no area was dragged. In that case nothing is captured and the last
@@ -291,7 +285,7 @@ Partial Public Class frmScreenNet
         ' Multi-capture recurses until an empty area is dragged. Each level autosaves after its
         ' inner calls return, so the latest capture is saved first.
         If mnMultiCapture.Checked And myRec.Width > 0 Then btnArea_Click(sender, e)
-        Threading.Thread.Sleep(CInt(My.Settings.WaitTime))
+        Threading.Thread.Sleep(My.Settings.WaitTime)
         Me.Show()
         Me.Focus()
         If Not myBmp Is Nothing Then Autosave(myBmp, Nothing) : myBmp.Dispose()
@@ -304,7 +298,6 @@ Partial Public Class frmScreenNet
         ' Waits below 200 ms become 500. For example, 150 becomes 500 and 300 stays 300.
         If myInt < 200 Then myInt = 500
         Dim success As Boolean = False
-        Dim Salvato As Boolean = False
         ' At least one output (clipboard, display, autosave or prompt) must be enabled. Otherwise
         ' the settings dialog opens and nothing is captured.
         If Not My.Settings.SendToClipboard And Not My.Settings.ShowCaptured And Not My.Settings.Autosave And Not My.Settings.AutoSavePrompt Then
@@ -323,7 +316,7 @@ Partial Public Class frmScreenNet
                 ' Tag keeps the previous WindowState so that it can be restored at the end.
                 Case mnActive.Name, btnActive.Name : Me.Tag = WindowState : Me.WindowState = FormWindowState.Minimized
             End Select
-            Threading.Thread.Sleep(CInt(My.Settings.WaitTime))
+            Threading.Thread.Sleep(My.Settings.WaitTime)
             Application.DoEvents()
         End If
 
@@ -386,7 +379,6 @@ Partial Public Class frmScreenNet
     Private Sub SalvaImmagine(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click, mnSaveAs.Click, mnSave.Click
         Dim frm As frmImage = getActiveForm()
         If frm Is Nothing Then Exit Sub
-        Dim lastFileName As String = Nothing
         ' Passing True for mnSaveAs asks for a new name. The last-file record changes only when
         ' the save succeeds.
         If frm.Salva(sender Is mnSaveAs) Then

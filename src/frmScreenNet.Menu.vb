@@ -277,7 +277,7 @@ Partial Public Class frmScreenNet
         Dim aLast() As String = str.Split("|")
         Dim myStrDef As String = Nothing
         If bRemove Then
-            For i As Single = LBound(aLast) To UBound(aLast)
+            For i As Integer = LBound(aLast) To UBound(aLast)
                 If Not mioFile = aLast(i) Then
                     If Not myStrDef = "" Then myStrDef = myStrDef & "|"
                     myStrDef = myStrDef & aLast(i)
@@ -289,7 +289,7 @@ Partial Public Class frmScreenNet
         End If
         ' Rebuilds the old entries without mioFile and without empty pieces, each prefixed by "|".
         ' An empty setting splits to a single "" and adds nothing.
-        For i As Single = LBound(aLast) To UBound(aLast)
+        For i As Integer = LBound(aLast) To UBound(aLast)
             Dim mystr As String = aLast(i)
             If Not mystr = "" Then
                 'elimino il duplicato
@@ -356,7 +356,7 @@ Partial Public Class frmScreenNet
         Dim obj As Object
         For Each obj In Me.mnLng.DropDownItems
             If TypeOf obj Is ToolStripMenuItem Then
-                CType(obj, ToolStripMenuItem).Checked = IIf(obj Is mnLng, True, False)
+                CType(obj, ToolStripMenuItem).Checked = obj Is mnLng
             End If
         Next
         ' Holding Ctrl at the moment of the click is passed as bWrite.
@@ -453,7 +453,7 @@ Partial Public Class frmScreenNet
     Private Sub mnHelpClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnDona.Click, _
 mnFeedBack.Click, mnHomePage.Click
         If sender Is mnHomePage Then
-            System.Diagnostics.Process.Start(mySession.ScreenNetUri.ToString)
+            System.Diagnostics.Process.Start(mySession.ScreenNetUri)
         ElseIf sender Is mnDona Then
             Dim u As New Uri(IO.Path.Combine(mySession.ScreenNetUri, "dona.html"))
             System.Diagnostics.Process.Start(u.ToString)
@@ -498,7 +498,7 @@ mnFeedBack.Click, mnHomePage.Click
         ' A single empty piece means the list is empty, so the separator stays hidden too.
         If aLast(0) = "" Then Exit Sub
         ' Only indices 0 to 3 have a menu item; any further pieces are ignored.
-        For i As Single = LBound(aLast) To UBound(aLast)
+        For i As Integer = LBound(aLast) To UBound(aLast)
             Select Case i
                 Case 0
                     mnLast1.Text = aLast(i)

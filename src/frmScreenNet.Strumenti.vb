@@ -8,7 +8,7 @@ Partial Public Class frmScreenNet
     Inherits System.Windows.Forms.Form
 
 
-#Region " Windows Form Designer generated code "
+#Region " Dichiarazioni "
     '
     'Dichiarazione
     '
@@ -283,9 +283,5 @@ Partial Public Class frmScreenNet
             }
         End If
     End Function
-
-#Region "ToolStrip"
-
-#End Region
 
 End Class

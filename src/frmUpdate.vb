@@ -96,7 +96,7 @@ Public Class frmUpdate
         Dim myUrl As String
         ' Path.Combine adds a backslash after a part lacking a trailing separator; new Uri turns
         ' it into a slash for an http address.
-        myUrl = Path.Combine(mySession.ScreenNetUri.ToString, "download")
+        myUrl = Path.Combine(mySession.ScreenNetUri, "download")
         myUrl = Path.Combine(myUrl, NewVersion.FileName)
 
         Dim UriUpdate As New Uri(myUrl)
@@ -131,7 +131,7 @@ Public Class frmUpdate
         btnAnnulla.Text = "Annulla"
         ' Whole numbers with digit grouping. TotalBytesToReceive is -1 when the server sends no
         ' length.
-        lblSize.Text = FormatNumber(e.BytesReceived, 0, TriState.False, TriState.UseDefault, TriState.True) & " bytes di " & FormatNumber(e.TotalBytesToReceive.ToString, 0, TriState.False, TriState.False, TriState.True)
+        lblSize.Text = FormatNumber(e.BytesReceived, 0, TriState.False, TriState.UseDefault, TriState.True) & " bytes di " & FormatNumber(e.TotalBytesToReceive, 0, TriState.False, TriState.False, TriState.True)
         lblSize.Visible = True
     End Sub
 
@@ -187,7 +187,7 @@ Public Class frmUpdate
         CType(sender, Button).Enabled = True
 
         If NewVersion.Version <> "" Then
-            btnDownload.Enabled = Not (NewVersion.Version = "")
+            btnDownload.Enabled = True
         End If
 
 
