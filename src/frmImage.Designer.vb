@@ -48,7 +48,7 @@ Partial Class frmImage
         Me.mnZoom900 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.mnZoomCustom = New System.Windows.Forms.ToolStripMenuItem
-        Me.mnEfffetti = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnEffetti = New System.Windows.Forms.ToolStripMenuItem
         Me.mnSmooth = New System.Windows.Forms.ToolStripMenuItem
         Me.mnDiffuse = New System.Windows.Forms.ToolStripMenuItem
         Me.mnScalaGrigio = New System.Windows.Forms.ToolStripMenuItem
@@ -61,7 +61,7 @@ Partial Class frmImage
         Me.mnFlip = New System.Windows.Forms.ToolStripMenuItem
         Me.mnFlipOriz = New System.Windows.Forms.ToolStripMenuItem
         Me.mnFlipVert = New System.Windows.Forms.ToolStripMenuItem
-        Me.mnRisize = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnResize = New System.Windows.Forms.ToolStripMenuItem
         Me.mnChangeDesktop = New System.Windows.Forms.ToolStripMenuItem
         Me.mnDesktopReplace = New System.Windows.Forms.ToolStripMenuItem
         Me.mnDeskTopCentred = New System.Windows.Forms.ToolStripMenuItem
@@ -164,7 +164,7 @@ Partial Class frmImage
         '
         'mnImmagine
         '
-        Me.mnImmagine.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnZoom, Me.mnEfffetti, Me.RuotaToolStripMenuItem, Me.mnFlip, Me.mnRisize, Me.mnChangeDesktop})
+        Me.mnImmagine.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnZoom, Me.mnEffetti, Me.RuotaToolStripMenuItem, Me.mnFlip, Me.mnResize, Me.mnChangeDesktop})
         Me.mnImmagine.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnImmagine.MergeIndex = 3
         Me.mnImmagine.Name = "mnImmagine"
@@ -251,12 +251,12 @@ Partial Class frmImage
         Me.mnZoomCustom.Size = New System.Drawing.Size(145, 22)
         Me.mnZoomCustom.Text = "120 % Custom"
         '
-        'mnEfffetti
+        'mnEffetti
         '
-        Me.mnEfffetti.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnSmooth, Me.mnDiffuse, Me.mnScalaGrigio, Me.mnNegative, Me.mnSepia, Me.mnShadow})
-        Me.mnEfffetti.Name = "mnEfffetti"
-        Me.mnEfffetti.Size = New System.Drawing.Size(186, 22)
-        Me.mnEfffetti.Text = "Effetti"
+        Me.mnEffetti.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnSmooth, Me.mnDiffuse, Me.mnScalaGrigio, Me.mnNegative, Me.mnSepia, Me.mnShadow})
+        Me.mnEffetti.Name = "mnEffetti"
+        Me.mnEffetti.Size = New System.Drawing.Size(186, 22)
+        Me.mnEffetti.Text = "Effetti"
         '
         'mnSmooth
         '
@@ -334,11 +334,11 @@ Partial Class frmImage
         Me.mnFlipVert.Size = New System.Drawing.Size(152, 22)
         Me.mnFlipVert.Text = "Verticalmente"
         '
-        'mnRisize
+        'mnResize
         '
-        Me.mnRisize.Name = "mnRisize"
-        Me.mnRisize.Size = New System.Drawing.Size(186, 22)
-        Me.mnRisize.Text = "Ridimensiona..."
+        Me.mnResize.Name = "mnResize"
+        Me.mnResize.Size = New System.Drawing.Size(186, 22)
+        Me.mnResize.Text = "Ridimensiona..."
         '
         'mnChangeDesktop
         '
@@ -527,7 +527,7 @@ Partial Class frmImage
     Friend WithEvents mnZoom900 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnZoomCustom As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnEfffetti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnEffetti As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnSmooth As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnDiffuse As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnScalaGrigio As System.Windows.Forms.ToolStripMenuItem
@@ -547,7 +547,7 @@ Partial Class frmImage
     Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnSepia As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ctMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents mnRisize As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnResize As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnChangeDesktop As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnDesktopReplace As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnDeskTopCentred As System.Windows.Forms.ToolStripMenuItem

@@ -237,7 +237,7 @@ Public Class frmImage
 
         Return NewBitmap
     End Function
-    Private Sub mnResize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnRisize.Click
+    Private Sub mnResize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnResize.Click
         Dim Fr As New frmResize()
         Dim t As New Size
         Fr.ImageSize = Me.PictureBox1.Image.Size

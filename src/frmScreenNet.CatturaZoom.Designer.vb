@@ -47,7 +47,7 @@ Partial Class frmScreenNet
     Friend WithEvents mnCaptureWindowNotify As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnAreaNotify As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnLastRegionNotify As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnActiveNofify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnActiveNotify As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnCaptureDeskTopNotify As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
 End Class

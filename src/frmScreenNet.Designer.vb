@@ -92,7 +92,7 @@ Partial Class frmScreenNet
         Me.mnRegionNotify = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnLastRegionNotify = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnCaptureWindowNotify = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnActiveNofify = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnActiveNotify = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnCaptureDeskTopNotify = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnOptionNotify = New System.Windows.Forms.ToolStripMenuItem()
@@ -706,7 +706,7 @@ Partial Class frmScreenNet
         '
         'ctmNotify
         '
-        Me.ctmNotify.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnVisualizzaNotify, Me.ToolStripMenuItem5, Me.mnScreenNotify, Me.mnAreaNotify, Me.mnRegionNotify, Me.mnLastRegionNotify, Me.mnCaptureWindowNotify, Me.mnActiveNofify, Me.mnCaptureDeskTopNotify, Me.ToolStripSeparator4, Me.mnOptionNotify, Me.mnConfigNotify, Me.mnAboutNotify, Me.ToolStripMenuItem1, Me.mnEsciNotify})
+        Me.ctmNotify.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnVisualizzaNotify, Me.ToolStripMenuItem5, Me.mnScreenNotify, Me.mnAreaNotify, Me.mnRegionNotify, Me.mnLastRegionNotify, Me.mnCaptureWindowNotify, Me.mnActiveNotify, Me.mnCaptureDeskTopNotify, Me.ToolStripSeparator4, Me.mnOptionNotify, Me.mnConfigNotify, Me.mnAboutNotify, Me.ToolStripMenuItem1, Me.mnEsciNotify})
         Me.ctmNotify.Name = "ctmNotify"
         Me.ctmNotify.Size = New System.Drawing.Size(151, 286)
         '
@@ -753,11 +753,11 @@ Partial Class frmScreenNet
         Me.mnCaptureWindowNotify.Text = "Finestra singola"
         Me.mnCaptureWindowNotify.Visible = False
         '
-        'mnActiveNofify
+        'mnActiveNotify
         '
-        Me.mnActiveNofify.Name = "mnActiveNofify"
-        Me.mnActiveNofify.Size = New System.Drawing.Size(150, 22)
-        Me.mnActiveNofify.Text = "Finestra attiva"
+        Me.mnActiveNotify.Name = "mnActiveNotify"
+        Me.mnActiveNotify.Size = New System.Drawing.Size(150, 22)
+        Me.mnActiveNotify.Text = "Finestra attiva"
         '
         'mnCaptureDeskTopNotify
         '

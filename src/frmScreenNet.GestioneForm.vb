@@ -16,7 +16,7 @@ Partial Public Class frmScreenNet
     ''' <summary>
     ''' Get the window under the cursor.
     ''' </summary>
-    Private Function getWindowsUnderCursor() As Integer
+    Private Function getWindowUnderCursor() As Integer
         Dim updatedCursorPosition = Cursor.Position
         Dim hWnd = WindowFromPoint(updatedCursorPosition.X, updatedCursorPosition.Y)
         Return hWnd
@@ -25,7 +25,7 @@ Partial Public Class frmScreenNet
     ''' <summary>
     ''' Draw a rectangle around the active window
     ''' </summary>
-    Private Sub DrawWindwowsRect(ByVal hWnd As Integer)
+    Private Sub DrawWindowRect(ByVal hWnd As Integer)
         Dim rect As Rectangle = New Rectangle()
         GetWindowRect(hWnd, rect)
 
@@ -296,7 +296,7 @@ Partial Public Class frmScreenNet
         mnEsci.Image = btnEsci.Image
         mnScreen.Image = btnScreen.Image
         mnActive.Image = btnActive.Image
-        mnActiveNofify.Image = mnActive.Image
+        mnActiveNotify.Image = mnActive.Image
         mnLastRegion.Image = btnLastRegion.Image
         mnRegion.Image = btnRegion.Image
         mnWallpaper.Image = btnWallpaper.Image

@@ -78,7 +78,7 @@ Partial Public Class frmScreenNet
             tmp = tmp & HotKeys.ActiveWindow.hotKeyChar.ToString
         End If
         mnActive.ShortcutKeyDisplayString = tmp
-        mnActiveNofify.ShortcutKeyDisplayString = tmp
+        mnActiveNotify.ShortcutKeyDisplayString = tmp
         btnActive.ShortcutKeyDisplayString = tmp
         tmp = ""
         If (HotKeys.Area.htModifiers And MOD_CONTROL) Then tmp = tmp & "Ctr+"
@@ -291,12 +291,12 @@ Partial Public Class frmScreenNet
         If Not myBmp Is Nothing Then Autosave(myBmp, Nothing) : myBmp.Dispose()
     End Sub
     Private Sub CatturaImmagine(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnScreen.Click, mnActive.Click, btnCattura.ButtonClick, _
-    btnScreen.Click, btnActive.Click, btnArea.Click, btnWallpaper.Click, btnLastRegion.Click, mnWallpaper.Click, mnActiveNofify.Click, _
+    btnScreen.Click, btnActive.Click, btnArea.Click, btnWallpaper.Click, btnLastRegion.Click, mnWallpaper.Click, mnActiveNotify.Click, _
     mnCaptureDeskTopNotify.Click, btnRegion.Click, mnRegion.Click, mnRegionNotify.Click
         Dim myBmp As Image = Nothing
-        Dim myInt As Integer = My.Settings.WaitTime
+        Dim Attesa As Integer = My.Settings.WaitTime
         ' Waits below 200 ms become 500. For example, 150 becomes 500 and 300 stays 300.
-        If myInt < 200 Then myInt = 500
+        If Attesa < 200 Then Attesa = 500
         Dim success As Boolean = False
         ' At least one output (clipboard, display, autosave or prompt) must be enabled. Otherwise
         ' the settings dialog opens and nothing is captured.
@@ -320,11 +320,11 @@ Partial Public Class frmScreenNet
             Application.DoEvents()
         End If
 
-        Threading.Thread.Sleep(myInt)
+        Threading.Thread.Sleep(Attesa)
         ' Notify items are matched by Name, so items copied under the same name also trigger.
         If sender Is btnScreen OrElse sender Is mnScreen Or sender.name = mnScreenNotify.Name Then
             myBmp = CaptureScreen(enCapture.FullScreen)
-        ElseIf sender Is btnActive OrElse sender Is mnActive OrElse sender Is mnActiveNofify Then
+        ElseIf sender Is btnActive OrElse sender Is mnActive OrElse sender Is mnActiveNotify Then
             myBmp = CaptureScreen(enCapture.ActiveWindow)
         ElseIf sender Is btnArea OrElse sender Is mnAreaNotify Then
             ' The area capture saves its own image, so myBmp stays Nothing here and success stays
@@ -364,7 +364,7 @@ Partial Public Class frmScreenNet
                 End Select
             End If
         End If
-        Threading.Thread.Sleep(myInt)
+        Threading.Thread.Sleep(Attesa)
         If Not Me.Visible Then
             Me.Visible = True
         ElseIf mnMultiCaptureNotify.Checked Then

@@ -314,29 +314,29 @@ Partial Public Class frmScreenNet
     ''' Returns Nothing on cancel, abort or an empty file name; callers test for Nothing.
     ''' </summary>
     Private Function ApriFile() As String
-        Dim frmDialogo As OpenFileDialog = OpenFileDialog1
-        frmDialogo.Reset()
-        frmDialogo.Filter = "Tutti i files (*.*)|*.*"
-        frmDialogo.Filter = frmDialogo.Filter & "|Bitmap (*.bmp)|*.bmp|Jpeg (*.jpg)|*.jpg|Gif (*.Gif)|*.gif|Portable Network Graphics (*.Png)|*.png"
-        frmDialogo.Filter = frmDialogo.Filter & "|Tagged Image File Format (*.tif)|*.tif"
+        Dim dlgApri As OpenFileDialog = OpenFileDialog1
+        dlgApri.Reset()
+        dlgApri.Filter = "Tutti i files (*.*)|*.*"
+        dlgApri.Filter = dlgApri.Filter & "|Bitmap (*.bmp)|*.bmp|Jpeg (*.jpg)|*.jpg|Gif (*.Gif)|*.gif|Portable Network Graphics (*.Png)|*.png"
+        dlgApri.Filter = dlgApri.Filter & "|Tagged Image File Format (*.tif)|*.tif"
         ' FilterIndex is 1-based, so 1 selects "all files".
-        frmDialogo.FilterIndex = 1
-        frmDialogo.CheckFileExists = True
-        frmDialogo.CheckPathExists = True
-        frmDialogo.DefaultExt = "*.*"
-        Select Case frmDialogo.ShowDialog
+        dlgApri.FilterIndex = 1
+        dlgApri.CheckFileExists = True
+        dlgApri.CheckPathExists = True
+        dlgApri.DefaultExt = "*.*"
+        Select Case dlgApri.ShowDialog
             Case Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.Abort
                 Return Nothing
             Case Else
-                If Not frmDialogo.FileName = "" Then
-                    Return frmDialogo.FileName
+                If Not dlgApri.FileName = "" Then
+                    Return dlgApri.FileName
                 End If
         End Select
         Return Nothing
     End Function
 
 
-    Private Sub ApriToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnApri.Click, btnOpen.Click
+    Private Sub mnApri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnApri.Click, btnOpen.Click
         'inietta file
         Dim MioFile As String = ApriFile()
         If MioFile Is Nothing Then Exit Sub
@@ -349,26 +349,26 @@ Partial Public Class frmScreenNet
         End Try
     End Sub
 
-    Private Sub mnLngItaliano_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnLngItaliano.Click, mnLngEnglish.Click
-        Dim mnLng As ToolStripMenuItem = sender
-        My.Settings.Language = mnLng.Text
+    Private Sub mnLingua_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnLngItaliano.Click, mnLngEnglish.Click
+        Dim mnVoce As ToolStripMenuItem = sender
+        My.Settings.Language = mnVoce.Text
         'di seguito solo per evidenziare il menu selezionato
         Dim obj As Object
-        For Each obj In Me.mnLng.DropDownItems
+        For Each obj In mnLng.DropDownItems
             If TypeOf obj Is ToolStripMenuItem Then
-                CType(obj, ToolStripMenuItem).Checked = obj Is mnLng
+                CType(obj, ToolStripMenuItem).Checked = obj Is mnVoce
             End If
         Next
         ' Holding Ctrl at the moment of the click is passed as bWrite.
-        LinguaCambia(mnLng.Text, GetAsyncKeyState(Keys.ControlKey) <> 0)
+        LinguaCambia(mnVoce.Text, GetAsyncKeyState(Keys.ControlKey) <> 0)
     End Sub
 
     Private Sub LinguaCambia(ByVal myLng As String, Optional ByVal bWrite As Boolean = False)
         Dim mList As ToolStripItem() = getAllMenu(True)
         Dim mioMenu As ToolStripMenuItem
         For Each mioMenu In mList
-            Dim VariantArray() As String = Lingua.LS3(Nothing, mioMenu.Name, "Menu", mioMenu.Text)
-            mioMenu.Text = VariantArray(0)
+            Dim testi() As String = Lingua.LS3(Nothing, mioMenu.Name, "Menu", mioMenu.Text)
+            mioMenu.Text = testi(0)
             ' Tooltips are cleared because the translated text replaces them.
             mioMenu.ToolTipText = Nothing
         Next
@@ -394,7 +394,7 @@ Partial Public Class frmScreenNet
         mnScreenNotify.Text = mnScreen.Text
         mnLastRegionNotify.Text = mnLastRegion.Text
         mnRegionNotify.Text = mnRegion.Text
-        mnActiveNofify.Text = mnActive.Text
+        mnActiveNotify.Text = mnActive.Text
     End Sub
 
     'menu AID
@@ -438,7 +438,7 @@ Partial Public Class frmScreenNet
         End If
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click, mnAbout.Click, mnAboutNotify.Click
+    Private Sub mnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click, mnAbout.Click, mnAboutNotify.Click
         Dim frm As New frmAbout
         frm.Opacity = 0.85
         If Me.ShowInTaskbar Then
@@ -560,10 +560,10 @@ mnLast2.Click, mnLast3.Click, mnLast4.Click
 #Region "ZOOM e COMBO"
     Private Sub btnZoom_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            btnZoom_SelectedIndexChanged(sender, e)
+            btnZoom_Click(sender, e)
         End If
     End Sub
-    Private Sub btnZoom_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomOut.Click, btnZoomIn.Click
+    Private Sub btnZoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomOut.Click, btnZoomIn.Click
         'provvede a scalare a 100, 50, oppure incrementare o devrementare se è inserito un valore
         'recupero form attivo
         Dim frm As frmImage = activeFrm

@@ -190,15 +190,15 @@ Partial Public Class frmScreenNet
                     cMnItem.Image = My.Resources.France.ToBitmap
             End Select
 
-            ' Every language item, whatever its name, is wired to mnLngItaliano_Click.
-            AddHandler cMnItem.Click, AddressOf mnLngItaliano_Click
+            ' Every language item, whatever its name, is wired to mnLingua_Click.
+            AddHandler cMnItem.Click, AddressOf mnLingua_Click
         Next
         ' Italiano is always offered, even with no matching .lng file, since getMessage has
         ' built-in text to fall back on.
         If hasItalian = False Then
             cMnItem = mnLng.DropDownItems.Add("Italiano")
             cMnItem.Image = My.Resources.Italian.ToBitmap
-            AddHandler cMnItem.Click, AddressOf mnLngItaliano_Click
+            AddHandler cMnItem.Click, AddressOf mnLingua_Click
         End If
     End Sub
 

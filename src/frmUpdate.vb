@@ -7,7 +7,7 @@ Public Class frmUpdate
     Private myTag As String = "<ScreenNetTag>"
     Private sizeOfUpdate As Long = 0
 
-    Private WithEvents TCP As New System.Net.WebClient
+    Private WithEvents WebClient1 As New System.Net.WebClient
 
     ''' <summary>
     ''' Version and file name of the newest release; Version stays "" until a page gives them.
@@ -68,7 +68,7 @@ Public Class frmUpdate
 
     Private Sub btnDownload_Click(sender As System.Object, e As System.EventArgs) Handles btnDownload.Click
         ' A download already running goes on; WebClient takes one at a time.
-        If TCP.IsBusy Then Return
+        If WebClient1.IsBusy Then Return
         If txtToSave.Text = "" Then
             txtToSave.Text = My.Application.Info.DirectoryPath
         End If
@@ -101,11 +101,11 @@ Public Class frmUpdate
 
         Dim UriUpdate As New Uri(myUrl)
         ' Returns at once; WebClient raises the progress and completion events on the UI thread.
-        TCP.DownloadFileAsync(UriUpdate, My.Settings.FolderNameDownload)
+        WebClient1.DownloadFileAsync(UriUpdate, My.Settings.FolderNameDownload)
 
     End Sub
 
-    Private Sub TCP_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles TCP.DownloadFileCompleted
+    Private Sub TCP_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClient1.DownloadFileCompleted
         If e.Cancelled Then
             ProgressBar1.Value = 0
         Else
@@ -120,10 +120,10 @@ Public Class frmUpdate
 
 
     Private Sub frmUpdate_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        TCP.CancelAsync()
+        WebClient1.CancelAsync()
     End Sub
 
-    Private Sub TCP_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles TCP.DownloadProgressChanged
+    Private Sub TCP_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles WebClient1.DownloadProgressChanged
         ' The percentage runs 0 to 100, matching the bar's default Maximum; 512,000 of 2,048,000
         ' bytes gives 25.
         ProgressBar1.Value = e.ProgressPercentage
@@ -136,12 +136,12 @@ Public Class frmUpdate
     End Sub
 
     Private Sub btnAnnulla_Click(sender As Object, e As System.EventArgs) Handles btnAnnulla.Click
-        If TCP.IsBusy Then
+        If WebClient1.IsBusy Then
             If MsgBox("Si vuole interrompere il download?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Download...") = MsgBoxResult.No Then
                 Return
             End If
 
-            TCP.CancelAsync()
+            WebClient1.CancelAsync()
             btnAnnulla.Text = "Esci"
         Else
             DialogResult = System.Windows.Forms.DialogResult.Cancel

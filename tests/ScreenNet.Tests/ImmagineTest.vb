@@ -57,7 +57,7 @@ Public Class ImmagineTest
                                        f.NumericUpDown1.Value = 80
                                        f.OK_Button.PerformClick()
                                    End Sub)
-            img.mnRisize.PerformClick()
+            img.mnResize.PerformClick()
         End Using
         Assert.Equal(New Size(80, 60), img.PictureBox1.Image.Size)
         Using d As New Dialoghi
@@ -66,12 +66,12 @@ Public Class ImmagineTest
                                        f.numWidthPerc.Value = 25
                                        f.OK_Button.PerformClick()
                                    End Sub)
-            img.mnRisize.PerformClick()
+            img.mnResize.PerformClick()
         End Using
         Assert.Equal(New Size(20, 15), img.PictureBox1.Image.Size)
         Using d As New Dialoghi
             d.Quando(Of frmResize)(Sub(f) f.Cancel_Button.PerformClick())
-            img.mnRisize.PerformClick()
+            img.mnResize.PerformClick()
         End Using
         Assert.Equal(New Size(20, 15), img.PictureBox1.Image.Size)
     End Sub
