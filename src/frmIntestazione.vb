@@ -26,9 +26,9 @@ Public Class frmIntestazione
         Dim sTesto As String = Nothing
         Dim s2 As String = "Testo di esempio"
         i1 = 0 : i2 = 0
-        Dim fFont As New Font("Verdiana", 16, FontStyle.Bold)
+        Dim fFont As New Font("Verdana", 16, FontStyle.Bold)
         If chkData.Checked Or chkOra.Checked Or chkPc.Checked Or chkUser.Checked Then
-            Dim FFont2 As New Font("Verdiana", 10, FontStyle.Bold)
+            Dim FFont2 As New Font("Verdana", 10, FontStyle.Bold)
             i2 = FFont2.Height
             FFont2.Dispose()
 
@@ -43,7 +43,7 @@ Public Class frmIntestazione
         g.Dispose()
         PictureBox1.Height = i1
         fFont.Dispose()
-        fFont = New Font("Verdiana", 10, FontStyle.Bold)
+        fFont = New Font("Verdana", 10, FontStyle.Bold)
         If chkPc.Checked Then
             ' The separator is added only once some text exists, so ticked details always join in
             ' the order computer, user, date, time.
