@@ -6,10 +6,10 @@ Module Lingua
     ''' </summary>
     Friend Function LS2(ByVal myObj As Control, Optional ByVal key As String = Nothing, Optional ByVal Section As String = Nothing, Optional ByVal def As String = Nothing) As String
         ' Get label from language
-        Dim str1, Str2 As String
-        Dim st1() As String
-        Dim st2 As String
-        Dim ii As Integer
+        Dim testo, riga As String
+        Dim righe() As String
+        Dim valore As String
+        Dim i As Integer
 
         If Section Is Nothing Then
             ' Drops the first three characters of the form name, so shorter names throw.
@@ -18,18 +18,18 @@ Module Lingua
 
         If Section Is Nothing Then Section = "ScreenNet"
         If key Is Nothing Then key = myObj.Tag
-        str1 = Nothing
+        testo = Nothing
         ' With no entry the control's current Text is used, split the same way.
         If def Is Nothing Then def = myObj.Text
-        st2 = IniRead(Section, key, def, My.Settings.Language & ".lng")
-        st1 = st2.Split("§"c)
-        For ii = 0 To st1.Length - 1
-            Str2 = st1(ii)
-            If str1 IsNot Nothing Then str1 = str1 & Environment.NewLine
-            str1 = str1 & Str2
+        valore = IniRead(Section, key, def, My.Settings.Language & ".lng")
+        righe = valore.Split("§"c)
+        For i = 0 To righe.Length - 1
+            riga = righe(i)
+            If testo IsNot Nothing Then testo = testo & Environment.NewLine
+            testo = testo & riga
         Next
 
-        Return str1
+        Return testo
 
     End Function
     ''' <summary>
@@ -39,10 +39,10 @@ Module Lingua
     Friend Function LS3(ByVal myObj As Control, Optional ByVal key As String = Nothing, Optional ByVal Section As String = Nothing, Optional ByVal def As String = Nothing) As String()
 
         ' Get label from language
-        Dim st2 As String
-        Dim st3() As String
-        Dim ii As Integer
-        Dim str1, str2 As String
+        Dim valore As String
+        Dim voci() As String
+        Dim i As Integer
+        Dim testo, riga As String
 
         If Section Is Nothing Then
             Section = myObj.FindForm.Name.Substring(3) ' frm
@@ -53,17 +53,17 @@ Module Lingua
         If def Is Nothing Then def = myObj.Text
 
 
-        st2 = IniRead(Section, key, def, My.Settings.Language & ".lng")
-        st3 = st2.Split("|")
-        For ii = LBound(st3) To UBound(st3)
-            str1 = Nothing
-            For Each str2 In st3(ii).Split("§"c)
-                If str1 IsNot Nothing Then str1 = str1 & Environment.NewLine
-                str1 = str1 & str2
+        valore = IniRead(Section, key, def, My.Settings.Language & ".lng")
+        voci = valore.Split("|")
+        For i = LBound(voci) To UBound(voci)
+            testo = Nothing
+            For Each riga In voci(i).Split("§"c)
+                If testo IsNot Nothing Then testo = testo & Environment.NewLine
+                testo = testo & riga
             Next
-            st3(ii) = str1
+            voci(i) = testo
         Next
-        Return st3
+        Return voci
     End Function
 
 End Module

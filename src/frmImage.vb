@@ -806,11 +806,11 @@ Public Class frmImage
             .CheckFileExists = False
             .CheckPathExists = True
             .DefaultExt = My.Settings.ExtensionDefault
-            Dim myL() As String
+            Dim filtri() As String
             Dim I As Integer
-            myL = .Filter.Split("|")
-            For I = LBound(myL) To UBound(myL)
-                If myL(I).ToUpper.Contains(.DefaultExt.ToUpper) Then
+            filtri = .Filter.Split("|")
+            For I = LBound(filtri) To UBound(filtri)
+                If filtri(I).ToUpper.Contains(.DefaultExt.ToUpper) Then
                     ' Each filter is a text and a pattern, and filter numbers start at 1.
                     .FilterIndex = I \ 2 + 1
                     Exit For

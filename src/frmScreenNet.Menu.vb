@@ -377,8 +377,8 @@ Partial Public Class frmScreenNet
         Dim mBtn As ToolStripItem
         For i As Integer = LBound(mList) To UBound(mList)
             mBtn = mList(i)
-            Dim s3 As String() = Lingua.LS3(Nothing, mBtn.Name, "Button", mBtn.Text)
-            mBtn.Text = s3(0)
+            Dim testi As String() = Lingua.LS3(Nothing, mBtn.Name, "Button", mBtn.Text)
+            mBtn.Text = testi(0)
             mBtn.ToolTipText = ""
         Next
 
