@@ -105,7 +105,7 @@ Public Class frmUpdate
 
     End Sub
 
-    Private Sub TCP_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClient1.DownloadFileCompleted
+    Private Sub WebClient1_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClient1.DownloadFileCompleted
         If e.Cancelled Then
             ProgressBar1.Value = 0
         Else
@@ -123,7 +123,7 @@ Public Class frmUpdate
         WebClient1.CancelAsync()
     End Sub
 
-    Private Sub TCP_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles WebClient1.DownloadProgressChanged
+    Private Sub WebClient1_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles WebClient1.DownloadProgressChanged
         ' The percentage runs 0 to 100, matching the bar's default Maximum; 512,000 of 2,048,000
         ' bytes gives 25.
         ProgressBar1.Value = e.ProgressPercentage
