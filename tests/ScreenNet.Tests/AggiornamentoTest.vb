@@ -60,7 +60,7 @@ Public Class AggiornamentoTest
     <Fact>
     Sub ControllaMostraLaVersioneEScaricaIlFile()
         Indirizzo("http://127.0.0.1:" & porta & "/")
-        Dim destinazione = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & ".zip")
+        Dim destinazione = PercorsoTemporaneo(".zip")
         Dim zip = Path.Combine(sito, "download", "ScreenNet-1.1.0.zip")
         Dim attesi = File.ReadAllBytes(zip)
         Using d As New Dialoghi
@@ -134,7 +134,7 @@ Public Class AggiornamentoTest
     Sub AnnullaFermaUnDownloadInCorso()
         Dim inviati As Long = -1
         Indirizzo("http://127.0.0.1:" & SitoLento(Sub(n) inviati = n) & "/")
-        Dim destinazione = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & ".zip")
+        Dim destinazione = PercorsoTemporaneo(".zip")
         Dim testo As String = Nothing
         Using d As New Dialoghi
             d.Quando(Of frmUpdate)(Sub(f)

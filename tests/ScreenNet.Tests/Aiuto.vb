@@ -99,6 +99,11 @@ Friend Module Aiuto
         Return Path.GetDirectoryName(Assembly.GetEntryAssembly().Location)
     End Function
 
+    ''' <summary>A path of its own in the temporary folder, for a file or a folder, ending in estensione; nothing is created.</summary>
+    Function PercorsoTemporaneo(Optional ByVal estensione As String = "") As String
+        Return Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & estensione)
+    End Function
+
     ''' <summary>Pumps messages for a while, so that shown forms paint and timers run.</summary>
     Sub Attendi(Optional ByVal ms As Integer = 300)
         Dim fine = Now.AddMilliseconds(ms)
@@ -149,7 +154,7 @@ Friend Module AiutoImmagini
 
     ''' <summary>Opens an image of its own, w by h, as a file dropped on the main window.</summary>
     Function NuovaImmagine(ByVal frm As ScreenNet.frmScreenNet, ByVal w As Integer, ByVal h As Integer) As ScreenNet.frmImage
-        Dim nome = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & ".png")
+        Dim nome = PercorsoTemporaneo(".png")
         Immagine(w, h).Save(nome, Imaging.ImageFormat.Png)
         Dim dati As New DataObject(DataFormats.FileDrop, New String() {nome})
         Chiama(frm, "frmScreenNet_DragDrop", frm, New DragEventArgs(dati, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))

@@ -145,7 +145,7 @@ Public Class CatturaTest
     Sub SfondoDesktopApreIlFileDelRegistroOAvvisa()
         Dim frm = Principale()
         Prepara()
-        Dim png = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & ".png")
+        Dim png = PercorsoTemporaneo(".png")
         Immagine(64, 48).Save(png, Imaging.ImageFormat.Png)
         Dim chiave = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
         chiave.SetValue("Wallpaper", png)

@@ -5,7 +5,7 @@ Public Class ConfigTest
     <Fact>
     Sub OkTieneCartellaNomeEstensioneEAttesaAnnullaNonCambiaNulla()
         Dim frm = Principale()
-        Dim cartella = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N"))
+        Dim cartella = PercorsoTemporaneo()
         Directory.CreateDirectory(cartella)
         With ScreenNet.My.MySettings.Default
             .ShowCaptured = True

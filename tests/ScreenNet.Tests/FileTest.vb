@@ -3,7 +3,7 @@ Imports ScreenNet
 Public Class FileTest
 
     Private Function FileImmagine(ByVal ext As String, ByVal formato As Imaging.ImageFormat) As String
-        Dim nome = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & ext)
+        Dim nome = PercorsoTemporaneo(ext)
         Immagine(40, 30).Save(nome, formato)
         Return nome
     End Function
@@ -71,7 +71,7 @@ Public Class FileTest
         Dim img = Immagini(frm).Single
         img.Activate()
         Attendi()
-        Dim jpg = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N") & ".jpg")
+        Dim jpg = PercorsoTemporaneo(".jpg")
         Using d As New Dialoghi
             d.File(jpg)
             frm.mnSaveAs.PerformClick()
@@ -87,7 +87,7 @@ Public Class FileTest
     <Fact>
     Sub ConAutosaveLaCatturaFiniseNellaCartellaConNomeEdEstensione()
         Dim frm = Principale()
-        Dim cartella = Path.Combine(Path.GetTempPath, "sn_" & Guid.NewGuid.ToString("N"))
+        Dim cartella = PercorsoTemporaneo()
         Directory.CreateDirectory(cartella)
         With ScreenNet.My.MySettings.Default
             .Autosave = True

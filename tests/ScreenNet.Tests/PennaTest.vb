@@ -10,14 +10,19 @@ Public Class PennaTest
         Evento(img.PictureBox1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 16, y, 0))
     End Sub
 
+    ''' <summary>A blue pen of the given size and opacity, as frmPen would store it.</summary>
+    Private Sub PennaBlu(ByVal spessore As Integer, ByVal opacita As Integer)
+        With ScreenNet.My.MySettings.Default
+            .PenColor = Color.Blue
+            .PenSize = spessore
+            .PenOpacity = opacita
+        End With
+    End Sub
+
     <Fact>
     Sub LaPennaDisegnaColColoreScelto_AnnullaToglieIlTratto()
         Dim frm = Principale()
-        With ScreenNet.My.MySettings.Default
-            .PenColor = Color.Blue
-            .PenSize = 4
-            .PenOpacity = 100
-        End With
+        PennaBlu(4, 100)
         Dim img = NuovaImmagine(frm, 100, 80)
         frm.tsZ200.PerformClick()
         frm.btnEdit.PerformButtonClick()
@@ -59,11 +64,7 @@ Public Class PennaTest
     <Fact>
     Sub LaPennaSemitrasparenteMescolaIlColore()
         Dim frm = Principale()
-        With ScreenNet.My.MySettings.Default
-            .PenColor = Color.Blue
-            .PenSize = 4
-            .PenOpacity = 50
-        End With
+        PennaBlu(4, 50)
         Dim img = NuovaImmagine(frm, 100, 80)
         frm.tsZoom100.PerformClick()
         frm.btnEdit.PerformButtonClick()
@@ -76,11 +77,7 @@ Public Class PennaTest
     <Fact>
     Sub AdattataAllaFinestraLaPennaDisegnaSottoIlPuntatore()
         Dim frm = Principale()
-        With ScreenNet.My.MySettings.Default
-            .PenColor = Color.Blue
-            .PenSize = 20
-            .PenOpacity = 100
-        End With
+        PennaBlu(20, 100)
         Dim img = NuovaImmagine(frm, 1600, 400)
         If Not img.fitToScreen Then frm.tsFitToScreen.PerformClick()
         Attendi(100)
