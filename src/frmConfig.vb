@@ -37,14 +37,7 @@ Public Class frmConfig
             grpHotKeys.Controls.AddRange(New Control() {lbl, chkCtrl(i), chkShift(i), cbTasto(i)})
         Next
         Text = LS2(Me, 1, "Config", Nothing)
-        For Each c In getControl(Me, True, Nothing)
-            If c.Tag IsNot Nothing Then
-                Select Case TypeName(c)
-                    Case "GroupBox", "Label", "CheckBox"
-                        c.Text = LS2(c, Nothing, "Config", Nothing)
-                End Select
-            End If
-        Next
+        TraduciControlli(Me)
     End Sub
 
     Private Sub ImpostaTasto(ByRef st As stKeys, ByVal i As Integer)

@@ -22,17 +22,8 @@ Public Class frmHelpName
             sValore = LS2(lblHelp, i, Nothing, "")
             If sValore <> "" Then sTesto &= Environment.NewLine & sValore
         Next
-        For Each c In getControl(Me, True, Nothing)
-            ' Untagged controls such as lblTest keep their text.
-            If c.Tag IsNot Nothing Then
-                Select Case TypeName(c)
-                    Case "GroupBox", "Label", "CheckBox"
-                        c.Text = LS2(c, Nothing, "Config", Nothing)
-                End Select
-
-
-            End If
-        Next
+        ' Untagged controls such as lblTest keep their text.
+        TraduciControlli(Me)
 
         lblHelp.Text = sTesto
     End Sub

@@ -76,6 +76,21 @@ Module modScreenNet
     End Function
 
     ''' <summary>
+    ''' Riquadri, etichette e caselle con un Tag prendono il testo dalla sezione Config del file
+    ''' di lingua; gli altri controlli tengono il loro.
+    ''' </summary>
+    Friend Sub TraduciControlli(ByVal Contenitore As Control)
+        For Each c As Control In getControl(Contenitore, True, Nothing)
+            If c.Tag IsNot Nothing Then
+                Select Case TypeName(c)
+                    Case "GroupBox", "Label", "CheckBox"
+                        c.Text = LS2(c, Nothing, "Config", Nothing)
+                End Select
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Copia dell'immagine con il testo scritto in Posizione; come filigrana il testo ha
     ''' un'ombra ed è semitrasparente.
     ''' </summary>
